@@ -18,9 +18,9 @@ Module basCommon
     ''' Courses 0 to 3 and question slots 0 to 34. Call Initialize on each element before use.
     ''' </summary>
     Public ShikenInfo(3, 34) As Shiken	'試験情報
-    Public AnsNum(4) As Short	'解答数	0=共通スキル　1以降=スキル1～n
-    Public CorrectNum(4) As Short	'正解数	0=共通スキル　1以降=スキル1～n
-    Public SkillCount(4) As Short	'スキルが含まれる数
+    Public AnsNum(5) As Short	'解答数	0=共通スキル　1以降=スキル1～n
+    Public CorrectNum(5) As Short	'正解数	0=共通スキル　1以降=スキル1～n
+    Public SkillCount(5) As Short	'スキルが含まれる数
     Public HistoryInfo(10) As History  '答解履歴
 
 End Module
