@@ -38,7 +38,8 @@
 ' decimal as Double, True/False as Boolean, anything else as String. Every child element is a
 ' member of the same name, and its own child elements are the items of that collection, found by
 ' Name or by position from 0 (by Index where the items carry one). Properties("X") reads property X
-' of any object. An element with text only holds that text as its Value.
+' of any object. An element with text only holds that text as its Value; the V elements of a Row
+' are its values.
 Imports System.Dynamic
 Imports System.Globalization
 Imports System.Xml.Linq
@@ -63,6 +64,10 @@ Namespace Microsoft.Office.Interop.Access
                 node.Props(a.Name.LocalName) = Typed(a.Value)
             Next
             For Each child As XElement In e.Elements
+                If child.Name.LocalName = "V" Then
+                    node.Items.Add(FromXml(child))
+                    Continue For
+                End If
                 Dim member As AccessNode = FromXml(child)
                 For Each item As XElement In child.Elements
                     member.Items.Add(FromXml(item))

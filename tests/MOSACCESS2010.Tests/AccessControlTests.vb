@@ -10,6 +10,7 @@ Public Class AccessControlTests
     <Fact>
     Public Sub TrustedLocationIsWrittenThenRemoved()
         Dim path As Object = Nothing
+        RestoreAllOptions() ' what an earlier start of Access wrote
         ResetAllOptions()
         Assert.Equal("Software\Microsoft\Office\14.0\Access\Security\Trusted Locations\Location0", FullLocation)
         Assert.Equal(0, RegOpenQueryValue(HKEY_CURRENT_USER, FullLocation, "Path", path))

@@ -3,12 +3,10 @@ Imports MOSACCESS2010.My
 Public Class MenuTests
     <Fact>
     Public Sub MenuStartsWithTheFourSetsLoaded()
-        Dim menu As frmMenu = MyProject.Forms.frmMenu
-        menu.Show()
-        Assert.Equal("Access2010", menu.Text)
+        Candidate.Prepare()
+        Assert.Equal("Access2010", MyProject.Forms.frmMenu.Text)
         Assert.Equal("a01-01.accdb", ShikenInfo(0, 0).QuestionFile)
         Assert.Equal("a04-34.accdb", ShikenInfo(3, 33).QuestionFile)
         Assert.Equal(CShort(EnumQuestion.LinkExcel), ShikenInfo(0, 1).QuestionInfo(0).BeforeQuestion)
-        menu.Hide()
     End Sub
 End Class
