@@ -10,7 +10,9 @@ Public Class AccessControlTests
     <Fact>
     Public Sub TrustedLocationIsWrittenThenRemoved()
         Dim path As Object = Nothing
-        RestoreAllOptions() ' what an earlier start of Access wrote
+        For i As Integer = 0 To 7 ' what an earlier start of Access wrote
+            RegDeleteKey(HKEY_CURRENT_USER, "Software\Microsoft\Office\14.0\Access\Security\Trusted Locations\Location" & i)
+        Next
         ResetAllOptions()
         Assert.Equal("Software\Microsoft\Office\14.0\Access\Security\Trusted Locations\Location0", FullLocation)
         Assert.Equal(0, RegOpenQueryValue(HKEY_CURRENT_USER, FullLocation, "Path", path))

@@ -2,14 +2,6 @@ Imports System.Xml.Linq
 
 ''' <summary>Each kind of thing the checks read, graded from a question file that holds the asked change and one that doesn't.</summary>
 Public Class AnswerTests
-    Private Shared Function CustomerForm(ByVal LabelLeft As Integer) As XElement
-        Return <Database><Forms><Form Name="顧客"><Controls>
-                   <%= From i In Enumerable.Range(0, 20) Select If(i Mod 2 = 0,
-                       <Control ControlType="109" Left="2200" Width="2000"/>,
-                       <Control ControlType="100" Left=<%= If(i = 7, LabelLeft, 1000) %> Width="1200"/>) %>
-               </Controls></Form></Forms></Database>
-    End Function
-
     Private Shared Function StartUp(ByVal FormName As String) As XElement
         Return <Database><Properties><Property Name="StartUpForm" Value=<%= FormName %>/></Properties></Database>
     End Function

@@ -42,4 +42,13 @@ Friend Module Candidate
         Grade = Q1
         CloseQuestion()
     End Function
+
+    ''' <summary>The 顧客 form with its labels moved right of a new column (LabelLeft 1000) or not.</summary>
+    Public Function CustomerForm(ByVal LabelLeft As Integer) As XElement
+        Return <Database><Forms><Form Name="顧客"><Controls>
+                   <%= From i In Enumerable.Range(0, 20) Select If(i Mod 2 = 0,
+                       <Control ControlType="109" Left="2200" Width="2000"/>,
+                       <Control ControlType="100" Left=<%= LabelLeft %> Width="1200"/>) %>
+               </Controls></Form></Forms></Database>
+    End Function
 End Module
