@@ -82,7 +82,7 @@ Partial Class frmQuestion
         'frmQuestion
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(792, 152)
+        Me.ClientSize = New System.Drawing.Size(792, 176)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblNumber)
         Me.Controls.Add(Me.lblTime)

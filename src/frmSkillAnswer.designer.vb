@@ -51,7 +51,7 @@ Partial Class frmSkillAnswer
         'frmSkillAnswer
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(324, 292)
+        Me.ClientSize = New System.Drawing.Size(324, 316)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblCount)
         Me.Controls.Add(Me.lstResult)

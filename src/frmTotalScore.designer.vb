@@ -88,7 +88,7 @@ Partial Class frmTotalScore
         'frmTotalScore
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(540, 268)
+        Me.ClientSize = New System.Drawing.Size(540, 292)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblDate)
         Me.Controls.Add(Me.lblTime)
