@@ -86,6 +86,10 @@ Module basUtility
         RegCloseKey(Handle)
     End Function
 
+    ''' <summary>
+    ''' Restores the default browser after a browser task (AtoSyori's CloseBrowser step). MaeSyori
+    ''' has no step that changes it, so there is nothing to restore.
+    ''' </summary>
     Public Sub ChangeDefaultBrowser(ByVal Mode As Short)
     End Sub
 End Module

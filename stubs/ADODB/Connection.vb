@@ -10,12 +10,6 @@ Namespace ADODB
 
         Public Property ConnectionString As String = ""
 
-        Public ReadOnly Property State As Integer
-            Get
-                Return If(Database Is Nothing, 0, 1)
-            End Get
-        End Property
-
         Public Sub Open(Optional ByVal ConnectionString As String = "", Optional ByVal UserID As String = "", Optional ByVal Password As String = "", Optional ByVal Options As Integer = -1)
             If ConnectionString <> "" Then Me.ConnectionString = ConnectionString
             Dim parts As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)

@@ -206,11 +206,5 @@ Namespace Microsoft.Office.Interop.Access
             result = Item(indexes(0))
             Return True
         End Function
-
-        Public Overrides Function ToString() As String
-            Dim v As Object = Nothing
-            If Props.TryGetValue("Value", v) Then Return CStr(v)
-            Return Name
-        End Function
     End Class
 End Namespace

@@ -108,12 +108,6 @@ Namespace Microsoft.Office.Interop.Access.Dao
             End Get
         End Property
 
-        Public ReadOnly Property BOF As Boolean
-            Get
-                Return Rows.Count = 0
-            End Get
-        End Property
-
         Public ReadOnly Property RecordCount As Integer
             Get
                 Return Rows.Count

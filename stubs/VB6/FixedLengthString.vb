@@ -19,9 +19,5 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
                 Text = If(NewValue, "").PadRight(Length).Substring(0, Length)
             End Set
         End Property
-
-        Public Overrides Function ToString() As String
-            Return Text
-        End Function
     End Class
 End Namespace
