@@ -85,6 +85,8 @@ Friend Class frmQuestion
     End Sub
 
     Private Sub cmdEnd_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdEnd.Click
+        ' Stopped first: the waits while the task closes let the timer tick again.
+        Timer1.Enabled = False
         CheckTask()
         CloseQuestion()
         FinishTasks()

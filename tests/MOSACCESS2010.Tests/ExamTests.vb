@@ -1,4 +1,4 @@
-Imports System.Xml.Linq
+Imports System.Reflection
 Imports MOSACCESS2010.My
 
 Public Class ExamTests
@@ -34,5 +34,26 @@ Public Class ExamTests
         Assert.Equal("問題3 ×", MyProject.Forms.frmTotalScore.lstResult.Items(2))
         MyProject.Forms.frmTotalScore.cmdMenu.PerformClick()
         Assert.True(MyProject.Forms.frmMenu.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ExamEndsAndGradesTheOpenTaskWhenTimeRunsOut()
+        Candidate.Prepare()
+        Ship("a01-01.accdb", CustomerForm(1000))
+        Dim Tick As MethodInfo = GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        With MyProject.Forms
+            .frmMenu.cmdExam.PerformClick()
+            For Second As Integer = 1 To TimeSpan.Parse(REMAIN_TIME).TotalSeconds - 1
+                Tick.Invoke(.frmQuestion.Timer1, {EventArgs.Empty})
+            Next
+            Assert.Equal("残り時間 00:00:01", .frmQuestion.lblTime.Text)
+            Assert.True(.frmQuestion.Visible)
+            Tick.Invoke(.frmQuestion.Timer1, {EventArgs.Empty})
+            Assert.False(.frmQuestion.Visible)
+            Assert.True(.frmFinish.Visible)
+            .frmFinish.Hide()
+            .frmMenu.Show()
+        End With
+        Assert.True(HistoryInfo(0).ScoreInfo(0).Correct)
     End Sub
 End Class
