@@ -46,7 +46,6 @@ Module basScore
             HistoryInfo(i) = HistoryInfo(i - 1)
         Next
         HistoryInfo(1) = HistoryInfo(0)
-        HistoryInfo(0).Initialize()
     End Sub
 
     ''' <summary>Records Q1 as the result of task QuestionNo in HistoryInfo(Index).</summary>

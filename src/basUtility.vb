@@ -58,8 +58,7 @@ Module basUtility
 
     ''' <summary>Closes the message box or dialog that Access left open (titled SubFormTitle).</summary>
     Public Sub CloseModalDialogs()
-        Dim hWnd As Integer = FindWindow("#32770", SubFormTitle)
-        If hWnd <> 0 Then PostMessage(hWnd, WM_CLOSE, 0, 0)
+        TerminateApplication("#32770", SubFormTitle)
     End Sub
 
     Public Function TwipsToPixelsX(ByVal Twips As Double) As Integer

@@ -14,16 +14,10 @@ Friend Class frmQuestion
 
     ''' <summary>Opens the first of the given tasks of set BunruiNo in Access, in mode HintMode.</summary>
     Public Sub StartTasks(ByVal TaskList As List(Of Short))
-        Dim i As Short
         Tasks = TaskList
         Position = 0
-        If HintMode <> HintModeList.RETRY Then
-            ' A new run: tasks never reached stay not correct.
-            HistoryInfo(0).Initialize()
-            For i = 0 To QuestionNum
-                HistoryInfo(0).ScoreInfo(i).Initialize()
-            Next
-        End If
+        ' A new run: tasks never reached stay not correct.
+        If HintMode <> HintModeList.RETRY Then HistoryInfo(0).Initialize()
         ExamStartTime = Now
         RemainTime = TimeSpan.Parse(REMAIN_TIME)
         lblTime.Visible = HintMode <> HintModeList.HINT

@@ -342,7 +342,6 @@ Namespace Microsoft.Office.Interop.Access
 
     Public Class DoCmd
         Private ReadOnly App As Application
-        Private Warnings As Boolean = True
 
         Friend Sub New(ByVal app As Application)
             Me.App = app
@@ -385,8 +384,8 @@ Namespace Microsoft.Office.Interop.Access
             App.OpenDatabase()
         End Sub
 
+        ''' <summary>Nothing here asks for confirmation, so there is no warning to turn on or off.</summary>
         Public Sub SetWarnings(ByVal WarningsOn As Object)
-            Warnings = CBool(WarningsOn)
         End Sub
     End Class
 
