@@ -4,6 +4,13 @@ Friend Class frmMenu
     Private Sub frmMenu_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim i, j As Short
         AssignAppVariable()
+        ' 作業領域(ポイント): TwipsToPixels(20 * ポイント) の逆で、1 ピクセルは 15 twips
+        With Screen.PrimaryScreen.WorkingArea
+            WorkRect.Left = .Left * 3 \ 4
+            WorkRect.Top = .Top * 3 \ 4
+            WorkRect.Right = .Right * 3 \ 4
+            WorkRect.Bottom = .Bottom * 3 \ 4
+        End With
         ' ShikenInfo and HistoryInfo hold structures whose arrays start as Nothing.
         For i = 0 To CourceNum - 1
             For j = 0 To QuestionNum
