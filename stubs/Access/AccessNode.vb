@@ -39,7 +39,8 @@
 ' member of the same name, and its own child elements are the items of that collection, found by
 ' Name or by position from 0 (by Index where the items carry one). Properties("X") reads property X
 ' of any object. An element with text only holds that text as its Value; the V elements of a Row
-' are its values.
+' are its values. A field that gives no OrdinalPosition has its place in its Fields collection
+' (from 0) as its OrdinalPosition, in TableDefs, QueryDefs and recordsets alike.
 Imports System.Dynamic
 Imports System.Globalization
 Imports System.Xml.Linq
@@ -71,6 +72,9 @@ Namespace Microsoft.Office.Interop.Access
                 Dim member As AccessNode = FromXml(child)
                 For Each item As XElement In child.Elements
                     member.Items.Add(FromXml(item))
+                    If child.Name.LocalName = "Fields" AndAlso Not member.Items.Last.Props.ContainsKey("OrdinalPosition") Then
+                        member.Items.Last.Props("OrdinalPosition") = member.Items.Count - 1
+                    End If
                 Next
                 member.Members.Clear()
                 node.Members(child.Name.LocalName) = member

@@ -136,7 +136,6 @@ Namespace Microsoft.Office.Interop.Access.Dao
                     For Each p As KeyValuePair(Of String, Object) In definition.Props
                         field.Props(p.Key) = p.Value
                     Next
-                    field.Props("OrdinalPosition") = If(definition.Prop("OrdinalPosition"), i)
                     field.Computed("Value") = Function() Me.Value(ordinal, definition)
                     list.Items.Add(field)
                 Next

@@ -48,6 +48,18 @@ Public Class AnswerTests
         Assert.False(Grade(2, 21, Grades(4)))
     End Sub
 
+    ''' <summary>The 個人別成績 query open in Datasheet view, its fields listed in the given order with no OrdinalPosition.</summary>
+    Private Shared Function StudentGrades(ByVal ParamArray Names() As String) As XElement
+        Return <Database><QueryDefs><QueryDef Name="個人別成績" CurrentView="2" SQL="SELECT 教員名簿.教員名 FROM 教員名簿;">
+                   <Fields><%= From f In Names Select <Field Name=<%= f %>/> %></Fields></QueryDef></QueryDefs></Database>
+    End Function
+
+    <Fact>
+    Public Sub QueryFieldOrder()
+        Assert.True(Grade(1, 1, StudentGrades("生徒ID", "クラス", "氏名", "筆記", "実技", "教員名")))
+        Assert.False(Grade(1, 1, StudentGrades("生徒ID", "氏名", "クラス", "筆記", "実技", "教員名")))
+    End Sub
+
     Private Shared Function GiftRelations(ByVal Attributes As Integer) As XElement
         Return <Database>
                    <Relations>
