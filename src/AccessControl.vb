@@ -472,7 +472,7 @@ ErrorHandler:
                     ' An empty BeforePara1 creates no folder, and the files go straight into the
                     ' base folder. BeforePara2 is always copied; Para3 to Para6 are copied only
                     ' when set, each keeping its file name.
-                    NewFolderName = GetFolderPath(FolderType.AccessSharedDocuments) & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
+                    NewFolderName = GetFolderPath(FolderType.AccessSharedDocuments) & "\" & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
                     If Not ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 = "" Then
                         MkDir(NewFolderName)
                     End If
@@ -491,7 +491,7 @@ ErrorHandler:
                     End If
                 Case 108 'フォルダを作成し、その中に、三つのファイル名を複写
                     ' This is the same as 107, but under the practice documents folder.
-                    NewFolder2Name = GetFolderPath(FolderType.MosDefaultDocuments) & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
+                    NewFolder2Name = GetFolderPath(FolderType.MosDefaultDocuments) & "\" & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
                     If Not ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 = "" Then
                         MkDir(NewFolder2Name)
                     End If

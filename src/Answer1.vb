@@ -4,7 +4,8 @@ Imports DAO = Microsoft.Office.Interop.Access.Dao
 Module Answer1
     ''' <summary>
     ''' Takes a zero-based task index and adds 1 before dispatch, so 0 selects CheckQ101 and 33
-    ''' selects CheckQ134. An index outside 0 to 33 matches no case and nothing is called.
+    ''' selects CheckQ134. An index outside 0 to 33 matches no case and nothing is called. The
+    ''' check leaves its verdict in Q1, which is returned.
     ''' </summary>
     Public Function CheckQ1(ByVal QuestionIndex As Short) As Boolean
         ' With On Error Resume Next here and in every check, a missing form, table, query or
@@ -81,6 +82,7 @@ Module Answer1
             Case 34
                 CheckQ1 = CheckQ134()
         End Select
+        CheckQ1 = Q1
     End Function
 
 
@@ -1060,12 +1062,12 @@ CloseMe:
         iWidth = MyApp.Reports(RepName).Width
         iItemSizeWidth = MyApp.Reports(RepName).Printer.ItemSizeWidth
 
-        ' B5 paper passes outright. 407.25 is 5 percent of 8145 twips, the target compared against
-        ' the report width and the printer item width.
+        ' B5 paper passes outright. Otherwise the report width and the printer item width must
+        ' agree within 407.25 twips, 5 percent of 8145, and one of them must be that near 8145.
         Q1 = False
         If MyApp.Reports(RepName).Printer.PaperSize = AcPrintPaperSize.acPRPSB5 Then
             Q1 = True
-        ElseIf ValueCheckWithError(iWidth, iItemSizeWidth, 407.25) = False Then
+        ElseIf ValueCheckWithError(iWidth, iItemSizeWidth, 407.25) = True Then
             If ValueCheckWithError(iWidth, 8145, 407.25) Then
                 Q1 = True
             ElseIf ValueCheckWithError(iItemSizeWidth, 8145, 407.25) Then
@@ -1213,12 +1215,12 @@ CloseMe:
 
         If rs Is Nothing Then Q1 = False : GoTo CloseMe
         ' The sixth column must be 会員割引, read from the recordset or else from the Name property of
-        ' field 5 of the first QueryDef.
+        ' field 5 of the query's QueryDef.
         If rs.Fields.Item(5).Name <> "会員割引" Then
-            If MyApp.CurrentDb.QueryDefs(0).Fields(5).Properties("Name") Is Nothing Then
+            If MyApp.CurrentDb.QueryDefs(QueName).Fields(5).Properties("Name") Is Nothing Then
                 Q1 = False : GoTo CloseMe
             Else
-                If MyApp.CurrentDb.QueryDefs(0).Fields(5).Properties("Name").Value <> "会員割引" Then
+                If MyApp.CurrentDb.QueryDefs(QueName).Fields(5).Properties("Name").Value <> "会員割引" Then
                     Q1 = False : GoTo CloseMe
                 End If
             End If
@@ -1230,14 +1232,12 @@ CloseMe:
             For i = 0 To 1000
                 iFirst = rs.Fields("数量").Value
                 rs.MoveNext()
-                ' At the last row MoveNext reaches EOF and this read fails, so iSecond keeps its
-                ' previous value, which equals iFirst. The comparison then passes and the EOF test
-                ' ends the loop.
+                ' After the last row MoveNext reaches EOF, and the loop ends before reading.
+                If rs.EOF Then Exit For
                 iSecond = rs.Fields("数量").Value
                 If iSecond < iFirst Then
                     Q1 = False : Exit For
                 End If
-                If rs.EOF Then Exit For
             Next
         End If
 

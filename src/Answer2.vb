@@ -10,7 +10,7 @@ Module Answer2
         On Error Resume Next
 
         ' The caller passes a zero-based index, so index 0 runs CheckQ201 and index 33 runs
-        ' CheckQ234. Any other value matches no Case and returns the Boolean default, False.
+        ' CheckQ234. Any other value matches no Case. The verdict the check leaves in Q1 is returned.
         QuestionIndex = QuestionIndex + 1
 
         Select Case QuestionIndex
@@ -84,6 +84,7 @@ Module Answer2
                 CheckQ2 = CheckQ234()
 
         End Select
+        CheckQ2 = Q1
 
     End Function
 
@@ -111,22 +112,21 @@ Module Answer2
             Dim i As Integer
             Dim rs As Microsoft.Office.Interop.Access.Dao.Recordset = db.OpenRecordset("教員名簿", Microsoft.Office.Interop.Access.Dao.RecordsetTypeEnum.dbOpenSnapshot, Microsoft.Office.Interop.Access.Dao.RecordsetOptionEnum.dbReadOnly)                'Recordsetオブジェクト（DAO）を作成
 
-            bTeacher1 = Not bTeacher10
+            bTeacher1 = False
 
             rs.MoveFirst()
-            ' Each pass reads the current row and then advances, so the loop leaves i equal to the
-            ' row count. With 10 rows, MoveNext after row 10 reaches EOF, and the next pass exits
-            ' with i = 10. Reading fields at EOF raises an error that On Error Resume Next skips.
-            ' Tables over 100 rows stop at i = 101.
+            ' Each pass stops at EOF, or reads the current row and then advances, so the loop leaves
+            ' i equal to the row count. With 10 rows, MoveNext after row 10 reaches EOF, and the
+            ' next pass exits with i = 10 before reading. Tables over 100 rows stop at i = 101.
             For i = 0 To 100
+                If rs.EOF = True Then
+                    Exit For
+                End If
+
                 If rs.Fields("教員ID").Value = "1" And rs.Fields("教員名").Value = "山田一郎" Then
                     bTeacher1 = True
                 ElseIf rs.Fields("教員ID").Value = "10" And rs.Fields("教員名").Value = "鈴木二郎" Then
                     bTeacher10 = True
-                End If
-
-                If rs.EOF = True Then
-                    Exit For
                 End If
                 rs.MoveNext()
             Next
@@ -296,7 +296,7 @@ Module Answer2
             MyApp.Forms(strFormName).Visible = False
         End If
 
-        For i = 1 To MyApp.Forms(strFormName).Controls.Count - 1        'すべてのコントロール
+        For i = 0 To MyApp.Forms(strFormName).Controls.Count - 1        'すべてのコントロール
             If MyApp.Forms(strFormName).Controls(i).ControlType = Microsoft.Office.Interop.Access.AcControlType.acTextBox Then
                 If MyApp.Forms(strFormName).Controls(i).Name = "予約ID" Then
                     ' Width is in twips, so 4440 is about 3.08 inches (4440 / 1440). The third

@@ -1,7 +1,8 @@
 Module Answer3
     ''' <summary>
     ''' Maps a zero-based task index to CheckQ301–CheckQ334: index 0 runs CheckQ301 and index 33
-    ''' runs CheckQ334. Any other index matches no Case, so the function returns its default False.
+    ''' runs CheckQ334. Any other index matches no Case. The function returns Q1, where the check
+    ''' leaves its verdict.
     ''' </summary>
     Public Function CheckQ3(ByVal QuestionIndex As Short) As Boolean
         On Error Resume Next
@@ -77,6 +78,7 @@ Module Answer3
             Case 34
                 CheckQ3 = CheckQ334()
         End Select
+        CheckQ3 = Q1
 
     End Function
 

@@ -8,7 +8,7 @@ Module Answer4
         On Error Resume Next
 
         ' QuestionIndex arrives zero-based, so after the increment 0 maps to case 1. Values
-        ' outside 0–33 match no case, and the function then returns False.
+        ' outside 0–33 match no case. The function returns Q1, where the check leaves its verdict.
         QuestionIndex += 1
 
         Select Case QuestionIndex
@@ -81,6 +81,7 @@ Module Answer4
             Case 34
                 CheckQ4 = CheckQ434()
         End Select
+        CheckQ4 = Q1
     End Function
 
     Private Function CheckQ401() As Boolean
@@ -736,14 +737,16 @@ Module Answer4
                 If rs.Fields(0).Name <> "商品名" Then
                     Q1 = False
                 End If
-                ' 21 grouped rows are expected, one per product name.
+                ' 21 grouped rows are expected, one per product name. The snapshot counts them all
+                ' only once it has moved to its last record.
+                rs.MoveLast()
                 If rs.RecordCount <> 21 Then
                     Q1 = False
                 End If
                 Dim sItemName As String
                 Dim iCount As Integer
                 rs.MoveFirst()
-                For iRow = 0 To rs.RecordCount
+                For iRow = 0 To rs.RecordCount - 1
                     sItemName = rs.Fields(0).Value
                     iCount = rs.Fields(1).Value
                     ' Two products are spot-checked for their summed quantity: アニシード must be 29

@@ -5,11 +5,11 @@ Module AnswerX
 	
 	''' <summary>
 	''' Routes a zero-based question index to its checker. Index 0 runs CheckQX01 and index 33 runs
-	''' CheckQX34. Any other value matches no case, so the result stays at its default of False.
+	''' CheckQX34. Any other value matches no case. The result is Q1, where the checker leaves its
+	''' verdict.
 	''' </summary>
 	Public Function CheckQX(ByVal QuestionIndex As Short) As Boolean
-		' With Resume Next, an error raised inside a checker skips the assignment. The caller then
-		' gets the value CheckQX already held, and no exception reaches it.
+		' With Resume Next, no error raised inside a checker reaches the caller.
 		On Error Resume Next
 		' QuestionIndex is passed ByVal, so this shift to one-based numbering does not change the
 		' caller's variable.
@@ -87,6 +87,7 @@ Module AnswerX
 				CheckQX = CheckQX34
 
 		End Select
+		CheckQX = Q1
 	End Function
 	
 	Public Function CheckQ5(ByVal QuestionIndex As Short) As Boolean

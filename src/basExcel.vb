@@ -56,8 +56,10 @@ Module basExcel
     Public Function CheckExceKeepFormat(ByRef filename As String) As Boolean
         On Error Resume Next
 
-        CheckExceKeepFormat = True
+        CheckExceKeepFormat = False
         ActivateWorkbook(filename)
+        ' A workbook that did not open stays False.
+        CheckExceKeepFormat = MyAppExcel.Workbooks.Count > 0
 
         ' Only the first worksheet is read. The result turns False when column A is checked
         ' against B, or else against C, with tolerance 0.1.

@@ -97,6 +97,6 @@ Friend Class frmFinish
 
     Private Sub cmdContinue_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.MouseLeave
         On Error Resume Next
-        cmdCancel.Image = ButtonImageOver.Images(3)
+        cmdCancel.Image = ButtonImage.Images(3)
     End Sub
 End Class

@@ -96,10 +96,12 @@ Namespace Microsoft.Office.Interop.Access.Dao
         Private ReadOnly Source As AccessNode
         Private ReadOnly Rows As List(Of AccessNode)
         Private Position As Integer
+        Private Reached As Integer
 
         Friend Sub New(ByVal source As AccessNode)
             Me.Source = source
             Rows = source.Member("Rows").Items
+            Reached = Math.Min(1, Rows.Count)
         End Sub
 
         Public ReadOnly Property EOF As Boolean
@@ -108,9 +110,10 @@ Namespace Microsoft.Office.Interop.Access.Dao
             End Get
         End Property
 
+        ''' <summary>As for a snapshot or dynaset: the records reached so far, all of them only after MoveLast.</summary>
         Public ReadOnly Property RecordCount As Integer
             Get
-                Return Rows.Count
+                Return Reached
             End Get
         End Property
 
@@ -122,6 +125,13 @@ Namespace Microsoft.Office.Interop.Access.Dao
         Public Sub MoveNext()
             If EOF Then Throw New InvalidOperationException("No current record.")
             Position += 1
+            Reached = Math.Max(Reached, Math.Min(Position + 1, Rows.Count))
+        End Sub
+
+        Public Sub MoveLast()
+            If Rows.Count = 0 Then Throw New InvalidOperationException("No current record.")
+            Position = Rows.Count - 1
+            Reached = Rows.Count
         End Sub
 
         ''' <summary>The fields of the table or query, each with the current record's Value.</summary>

@@ -22,4 +22,19 @@ Public Class AccessControlTests
         Assert.Equal("", FullLocation)
         Assert.NotEqual(0, RegOpenQueryValue(HKEY_CURRENT_USER, created, "Path", path))
     End Sub
+
+    ''' <summary>Setup 107 and 108 make the task's folder under Pictures or Documents and copy its file into it.</summary>
+    <Fact>
+    Public Sub SetupCopiesIntoTheNamedFolder()
+        Ship("Sea.JPG", <Picture/>)
+        IO.Directory.CreateDirectory(GetFolderPath(FolderType.AccessSharedDocuments))
+        For Each Action As Short In {107, 108}
+            ShikenInfo(2, 22).QuestionInfo(0).BeforeQuestion = Action
+            ShikenInfo(2, 22).QuestionInfo(0).BeforePara1 = "海"
+            Grade(2, 22, <Database/>)
+            Assert.True(IO.File.Exists(GetFolderPath(If(Action = 107, FolderType.AccessSharedDocuments, FolderType.MosDefaultDocuments)) & "/海/Sea.JPG"))
+        Next
+        ShikenInfo(2, 22).QuestionInfo(0).BeforeQuestion = 107
+        ShikenInfo(2, 22).QuestionInfo(0).BeforePara1 = ""
+    End Sub
 End Class

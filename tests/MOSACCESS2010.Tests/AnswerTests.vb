@@ -40,12 +40,22 @@ Public Class AnswerTests
                    </Rows></QueryDef></QueryDefs></Database>
     End Function
 
+    ''' <summary>The 売上集計 query open in Datasheet view: 21 products with their summed 数量.</summary>
+    Private Shared Function SalesTotals() As XElement
+        Return <Database><QueryDefs><QueryDef Name="売上集計" CurrentView="2" SQL="SELECT 取扱商品.商品名, Sum(売上.数量) AS 合計 FROM 取扱商品 INNER JOIN 売上 ON 取扱商品.商品コード = 売上.商品コード GROUP BY 取扱商品.商品名;">
+                   <Fields><Field Name="商品名"/><Field Name="合計" Type="4"/></Fields>
+                   <Rows><Row><V>アニシード</V><V>29</V></Row><Row><V>アンジェリカ</V><V>11</V></Row>
+                       <%= From r In Enumerable.Range(1, 19) Select <Row><V>商品<%= r %></V><V><%= r %></V></Row> %>
+                   </Rows></QueryDef></QueryDefs></Database>
+    End Function
+
     <Fact>
     Public Sub QuerySqlAndRows()
         Assert.True(Grade(0, 24, CourseCount("SELECT 申込.講座コード, Count(申込.会員コード) AS 人数 FROM 申込 GROUP BY 申込.講座コード;")))
         Assert.False(Grade(0, 24, CourseCount("SELECT 申込.講座コード, 申込.会員コード FROM 申込;")))
         Assert.True(Grade(2, 21, Grades(0)))
         Assert.False(Grade(2, 21, Grades(4)))
+        Assert.True(Grade(3, 16, SalesTotals()))
     End Sub
 
     ''' <summary>The 個人別成績 query open in Datasheet view, its fields listed in the given order with no OrdinalPosition.</summary>
@@ -94,12 +104,21 @@ Public Class AnswerTests
                </Report></Reports></Database>
     End Function
 
+    ''' <summary>The 商品一覧 report, closed, on A4 paper, its width and the printer's item width 8145 twips.</summary>
+    Private Shared Function ProductReport() As XElement
+        Return <Database><Reports><Report Name="商品一覧" Width="8145">
+                   <Printer Orientation="1" PaperSize="9" ItemSizeWidth="8145"/>
+                   <Controls><%= From i In Enumerable.Range(1, 7) Select <Control ControlType="109"/> %></Controls>
+               </Report></Reports></Database>
+    End Function
+
     <Fact>
     Public Sub ReportSectionsAndPrinter()
         Assert.True(Grade(1, 2, TourReport(13688029)))
         Assert.False(Grade(1, 2, TourReport(16777215)))
         Assert.True(Grade(2, 13, SalesReport(2)))
         Assert.False(Grade(2, 13, SalesReport(1)))
+        Assert.True(Grade(0, 26, ProductReport()))
     End Sub
 
     ''' <summary>

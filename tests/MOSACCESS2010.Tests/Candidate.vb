@@ -34,12 +34,11 @@ Friend Module Candidate
         If Work IsNot Nothing Then Work()
         Q1 = False
         Select Case Kai
-            Case 0 : CheckQ1(Index)
-            Case 1 : CheckQ2(Index)
-            Case 2 : CheckQ3(Index)
-            Case 3 : CheckQ4(Index)
+            Case 0 : Grade = CheckQ1(Index)
+            Case 1 : Grade = CheckQ2(Index)
+            Case 2 : Grade = CheckQ3(Index)
+            Case 3 : Grade = CheckQ4(Index)
         End Select
-        Grade = Q1
         CloseQuestion()
     End Function
 
