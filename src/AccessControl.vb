@@ -457,18 +457,18 @@ ErrorHandler:
 
         For i = 0 To 3
             Select Case ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforeQuestion
-                Case 101
+                Case BeforeQuestion.CopyFile
                     ' For 101, 105, 106 and 110 the Para values are full source and target paths.
                     ' For 107 and 108 they are bare file names under SourceDir.
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara2)
-                Case 105 '二つのファイル名を複写
+                Case BeforeQuestion.Copy2File '二つのファイル名を複写
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara2)
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara3, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara4)
-                Case 106 '三つのファイル名を複写
+                Case BeforeQuestion.Copy3File '三つのファイル名を複写
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara2)
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara3, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara4)
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara5, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6)
-                Case 107 'フォルダを作成し、その中に、一つのファイル名を複写
+                Case BeforeQuestion.CopySourceFilesToMyPictDir 'フォルダを作成し、その中に、一つのファイル名を複写
                     ' An empty BeforePara1 creates no folder, and the files go straight into the
                     ' base folder. BeforePara2 is always copied; Para3 to Para6 are copied only
                     ' when set, each keeping its file name.
@@ -489,7 +489,7 @@ ErrorHandler:
                     If Not ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6 = "" Then
                         FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6, NewFolderName & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6)
                     End If
-                Case 108 'フォルダを作成し、その中に、三つのファイル名を複写
+                Case BeforeQuestion.CopySourceFilesToMyDocDir 'フォルダを作成し、その中に、三つのファイル名を複写
                     ' This is the same as 107, but under the practice documents folder.
                     NewFolder2Name = GetFolderPath(FolderType.MosDefaultDocuments) & "\" & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
                     If Not ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 = "" Then
@@ -508,18 +508,18 @@ ErrorHandler:
                     If Not ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6 = "" Then
                         FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6, NewFolder2Name & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6)
                     End If
-                Case 109 'フォルダを作成 一つ下を削除
+                Case BeforeQuestion.MakeDir 'フォルダを作成 一つ下を削除
                     MkDir(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1)
                     ' The second folder is created only when it is given.
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara2.Length > 0 Then MkDir(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara2)
-                Case 110
+                Case BeforeQuestion.MakeDirCopyFile
                     MkDir(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1)
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara2, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara3)
-                Case 111
-                Case 121
-                Case 166
+                Case BeforeQuestion.PausePrinter
+                Case BeforeQuestion.OpenAttachmentsInFullScreen
+                Case BeforeQuestion.UserControlOff
                     MyApp.UserControl = False
-                Case 167
+                Case BeforeQuestion.SetWarnings
                     ' A BeforePara1 of 0 turns Access warnings off; any other value turns them on.
                     If CStr(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1) = 0 Then
                         MyApp.DoCmd.SetWarnings(False)
@@ -679,15 +679,15 @@ ErrorHandler:
     
         For i = 0 To 3
             Select Case ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterQuestion
-                Case 167
+                Case AfterQuestion.CloseGroupingPaneForForm
                     CloseGroupingPaneForForm(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
-                Case 166
+                Case AfterQuestion.CloseGroupingPaneForReport
                     CloseGroupingPaneForReport(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
-                Case 168
+                Case AfterQuestion.ClosePropertyWindowForForm
                     ClosePropertyWindowForForm(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
-                Case 170
+                Case AfterQuestion.ClosePropertyWindowForReport
                     ClosePropertyWindowForReport(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
-                Case 169
+                Case AfterQuestion.ClosePropertyWindowForTable
                     ClosePropertyWindowForTable(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
             End Select
         Next 
@@ -700,18 +700,18 @@ ErrorHandler:
     
         For i = 0 To 3
             Select Case ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterQuestion
-                Case 106
+                Case AfterQuestion.CopyFile
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2)
-                Case 107
+                Case AfterQuestion.DelFile
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
-                Case 108
+                Case AfterQuestion.Del2File
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2)
-                Case 109
+                Case AfterQuestion.Del3File
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2)
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara3)
-                Case 110
+                Case AfterQuestion.DelAllFilesRmDirDel
                     ' Contents are deleted before RmDir, which only removes empty folders.
                     ' AfterPara2 to AfterPara6 count as set only when longer than 5 characters.
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1 & "\*.*")
@@ -739,9 +739,9 @@ ErrorHandler:
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara6.Length > 5 Then
                         Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara6)
                     End If
-                Case 112
+                Case AfterQuestion.CloseFile
                     CloseAllDocuments()
-                Case 113
+                Case AfterQuestion.CloseDelFile
                     CloseAllDocuments()
                     ' This waits two seconds after closing all documents, before the files are
                     ' deleted.
@@ -752,7 +752,7 @@ ErrorHandler:
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2.Length > 5 Then
                         Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2)
                     End If
-                Case 104
+                Case AfterQuestion.CloseBrowser
                     ClassName = "IEFrame"
                     hWnd2 = FindWindow(ClassName, vbNullString)
                     If hWnd2 <> 0 Then
@@ -768,27 +768,27 @@ ErrorHandler:
                     End If
 
                     ChangeDefaultBrowser(1)
-                Case 103
+                Case AfterQuestion.CloseClipBoard
                     MyApp.CommandBars.Item("Office Clipboard").Visible = False
-                Case 117
+                Case AfterQuestion.RemoveDir
                     RmDir(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
-                Case 119
+                Case AfterQuestion.ResumePrinter
                     'None
-                Case 101
+                Case AfterQuestion.CloseResearch
                     MyApp.CommandBars("Research").Visible = False
-                Case 100
+                Case AfterQuestion.CloseCommandBars
                     MyApp.CommandBars(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1).Visible = False
                     ' The second command bar is hidden only when AfterPara2 is longer than 3
                     ' characters.
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2.Length > 3 Then
                         MyApp.CommandBars(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2).Visible = False
                     End If
-                Case 133
+                Case AfterQuestion.RestartApp
                     ' This restarts Access. QuitApp also deletes the question file and leftover
                     ' files.
                     QuitApp()
                     SetMyApplication()
-                Case 102
+                Case AfterQuestion.CloseOutlook
                     Dim Outlook As Object
                     ' GetObject fails when Outlook is not running. Under Resume Next, Outlook then
                     ' stays Nothing and nothing is quit.
@@ -797,15 +797,15 @@ ErrorHandler:
                     Else
                         Outlook.Application.Quit()
                     End If
-                Case 145
-                Case 138
-                Case 141
-                Case 157
-                Case 127
+                Case AfterQuestion.RestoreGrid
+                Case AfterQuestion.RestoreUserNameInitials
+                Case AfterQuestion.RestoreOpenAttachmentsInFullScreen
+                Case AfterQuestion.HideEditMark
+                Case AfterQuestion.CloseSignaturesPane
 
-                Case 164
+                Case AfterQuestion.RestoreLabelErrorCheck
                     MyApp.SetOption("New Unassociated Labels Error Checking", LabelErrorCheck)
-                Case 165
+                Case AfterQuestion.TerminateWindow
                     TerminateApplication(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1, vbNullString)
                     System.Windows.Forms.Application.DoEvents()
             End Select

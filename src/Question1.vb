@@ -67,17 +67,17 @@ Module Question1
         ' Only a01-02 and a01-17 set BeforeQuestion here. BeforePara1 is built from SourceDir and
         ' BeforePara2 from GetFolderPath(5), each with the same file name, so both must name the
         ' same file.
-        ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = EnumQuestion.LinkExcel
+        ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile
         ' SourceDir is joined to the file name with no separator, so it must already end with a
         ' path separator. GetFolderPath(5) below gets "\" added before the file name, so its
         ' result must not end with one, or the path gets a doubled separator.
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = SourceDir & "商品.xlsx"
         ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\商品.xlsx"
-        ' CheckTable gets its file path through AfterPara1. Tasks without an AfterQuestion line
+        ' DelFile gets its file path through AfterPara1. Tasks without an AfterQuestion line
         ' leave that field unassigned by this method.
-        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = EnumQuestion.CheckTable
-        ' AfterPara1 repeats the exact path built for BeforePara2, so the check after the task
-        ' reads the same file that the preparation step was given. If one of the two changes, the
+        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
+        ' AfterPara1 repeats the exact path built for BeforePara2, so the step after the task
+        ' deletes the same file that the preparation step copied. If one of the two changes, the
         ' other must change with it.
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\商品.xlsx"
         j = j + 1
@@ -94,8 +94,8 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).Rank = "A"
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
-        ' The SetOption check for this task gets no AfterPara1; only the check kind is assigned.
-        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = EnumQuestion.SetOption
+        ' RestoreLabelErrorCheck gets no AfterPara1; only the step is assigned.
+        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.RestoreLabelErrorCheck
         j = j + 1
 
         ShikenInfo(i, j).QuestionFile = "a01-04.accdb"
@@ -194,10 +194,10 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).Rank = "A"
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
-        ' The layout check gets the report name as its only parameter. "ツアー" must stay identical
+        ' ClosePropertyWindowForReport gets the report name as its only parameter. "ツアー" must stay identical
         ' to the report named in the instruction text above and in a01-10.accdb, so renaming the
         ' report in either place means changing this value too.
-        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = EnumQuestion.ReportLayout
+        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForReport
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = "ツアー"
         j = j + 1
 
@@ -297,14 +297,14 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).Rank = "A"
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
-        ' This task uses the same LinkExcel preparation and CheckTable check as a01-02, but with a
+        ' This task uses the same CopyFile preparation and DelFile step as a01-02, but with a
         ' text file instead of a workbook. The paths follow the same SourceDir and
         ' GetFolderPath(5) pattern, so the separator rules noted there apply here too.
-        ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = EnumQuestion.LinkExcel
+        ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = SourceDir & "会員名簿追加分.txt"
         ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\会員名簿追加分.txt"
-        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = EnumQuestion.CheckTable
-        ' As in a01-02, this is the same path as BeforePara2, so the preparation and the check
+        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
+        ' As in a01-02, this is the same path as BeforePara2, so the preparation and the step
         ' refer to one file.
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\会員名簿追加分.txt"
         j = j + 1
@@ -363,10 +363,10 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).Rank = "A"
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
-        ' ReportField gets the report name "顧客連絡先", the same name the instruction text uses.
+        ' CloseGroupingPaneForReport gets the report name "顧客連絡先", the same name the instruction text uses.
         ' Renaming the report in the practice file or in the text means updating this parameter
         ' too.
-        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = EnumQuestion.ReportField
+        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseGroupingPaneForReport
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = "顧客連絡先"
         j = j + 1
 
@@ -480,10 +480,10 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).Rank = "A"
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
-        ' For the CodeWindow check, AfterPara1 holds the string wndclass_desked_gsk rather than
-        ' the name of a form, report or table, unlike the report checks in this set. Keep the
+        ' For TerminateWindow, AfterPara1 holds the window class wndclass_desked_gsk rather than
+        ' the name of a form, report or table, unlike the report steps in this set. Keep the
         ' string exactly as written.
-        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = EnumQuestion.CodeWindow
+        ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.TerminateWindow
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = "wndclass_desked_gsk"
         j = j + 1
 

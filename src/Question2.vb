@@ -54,7 +54,7 @@ Module Question2
         ' Only tasks 1, 13, 21 and 33 set any before or after step. Task 1 is the only one that
         ' sets a step to run before the task. Step 101 gets two paths: the source file in
         ' BeforePara1 and the place it goes in BeforePara2.
-        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforeQuestion = 101
+        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile
         ' SourceDir is joined to the file name with no separator. SourceDir must therefore already
         ' end with one, or the path runs the folder and file name together.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforePara1 = SourceDir & "教員.accdb"
@@ -65,7 +65,7 @@ Module Question2
         ' The after step gets exactly the path that the setup step wrote to, BeforePara2 above. If
         ' either path changes, the other must change with it, or the after step works on a file
         ' the setup never placed.
-        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = 107
+        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\教員.accdb"
 
         '実習問題2
@@ -257,7 +257,7 @@ Module Question2
         ' task text character for character, including the full-width brackets being absent. The
         ' task text tells the student to leave the report open, so the after step sees it still
         ' open.
-        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = 166
+        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseGroupingPaneForReport
         ' This name is the same report the text refers to as 「予約状況」. Renaming the report in the
         ' exercise file means changing both this value and the text.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = "予約状況"
@@ -385,7 +385,7 @@ Module Question2
         ' only this path ties it to the Documents folder. The file name is the backup name from
         ' the task text with .accdb added. If the text's backup name changes, this name must
         ' change with it.
-        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = 107
+        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
         ' As in task 1, a backslash is added after GetFolderPath(5), so its result must not
         ' already end with one.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\顧客バックアップ.accdb"
@@ -582,7 +582,7 @@ Module Question2
         ' Step 166 is used again with a report name. The name must match the report the task text
         ' names exactly. Unlike task 13, the text here tells the student to save the report rather
         ' than leave it open.
-        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = 166
+        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseGroupingPaneForReport
         ' This is the same report the text refers to as 「個人成績一覧」. If either one is renamed, the
         ' other must be renamed too.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = "個人成績一覧"

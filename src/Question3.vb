@@ -57,14 +57,14 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
 		' Before-step 101 takes a source path in BeforePara1 and a destination path in
 		' BeforePara2. a03_17 uses the same shape.
-		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = 101			'操作前処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile			'操作前処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = SourceDir & "ギフト.accdb" '複製元ファイル
 		' This destination and AfterPara1 below are the same expression, so the after-step handles
 		' the very file the before-step placed. Change both together.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\ギフト.accdb" '複製元ファイル
 		' After-step 113 also appears in a03_12 and a03_27, each time with file paths in its
 		' parameters.
-		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = 113			'操作後処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseDelFile			'操作後処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\ギフト.accdb" '複製後ファイル
 		'/////////////////////////////////////////////////////////
 
@@ -82,7 +82,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Rank = "A"			'ランク
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
-		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = 170			'操作後処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForReport			'操作後処理問題番号
 		' This must equal the report name the instruction asks the user to save, 生徒リスト. Change
 		' both together.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = "生徒リスト"
@@ -150,7 +150,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Rank = "A"			'ランク
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
-		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = 168			'操作後処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForForm			'操作後処理問題番号
 		' This must equal the form named in the instruction, 申込フォーム. Change both together.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = "申込フォーム"
 		'/////////////////////////////////////////////////////////
@@ -235,7 +235,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
 		' Unlike the 101 blocks, this before-step takes three values, BeforePara1 to BeforePara3.
 		' Its after-step 113 takes two, AfterPara1 and AfterPara2.
-		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = 110			'操作前処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.MakeDirCopyFile			'操作前処理問題番号
 		' Keep the trailing backslash. BeforePara3 appends the file name straight onto this, while
 		' other paths in this file put "\" in front of the name.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = GetFolderPath(26) & "\Microsoft\Templates\Access\" 'テンプレートフォルダ
@@ -244,7 +244,7 @@ Module Question3
 		' BeforePara1 is X\Microsoft\Templates\Access\ and this becomes
 		' X\Microsoft\Templates\Access\ツアー.accdt.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara3 = ShikenInfo(P, C).QuestionInfo(0).BeforePara1 & "ツアー.accdt" '複製元ファイル
-		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = 113			'操作後処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseDelFile			'操作後処理問題番号
 		' This reads BeforePara3, so it has to stay below that line. The after-step then gets the
 		' same template path the before-step copied to.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = ShikenInfo(P, C).QuestionInfo(0).BeforePara3 '複製後ファイル
@@ -331,12 +331,12 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Rank = "A"			'ランク
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
-		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = 101			'操作前処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile			'操作前処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = SourceDir & "顧客.csv" '複製元ファイル
 		' This is the same pairing as in a03_2: BeforePara2 and AfterPara1 name one path. Here the
 		' after-step is 107, where a03_2 uses 113.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\顧客.csv" '複製元ファイル
-		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = 107			'操作後処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile			'操作後処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\顧客.csv" '複製後ファイル
 		'/////////////////////////////////////////////////////////
 
@@ -434,12 +434,12 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Rank = "A"			'ランク
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
-		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = 107			'操作前処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopySourceFilesToMyPictDir			'操作前処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = "" '複製元ファイル
 		' This is a bare file name, not joined to SourceDir as in the 101 blocks. It must match
 		' the file name in AfterPara1 below.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = "Sea.JPG" '複製元ファイル
-		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = 107			'操作後処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile			'操作後処理問題番号
 		' This uses the same file name as BeforePara2, under GetFolderPath(39) rather than
 		' GetFolderPath(5).
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(39) & "\Sea.JPG" '複製後ファイル
@@ -507,7 +507,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Rank = "A"			'ランク
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
-		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = 113			'操作後処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseDelFile			'操作後処理問題番号
 		' The file name repeats this task's QuestionFile. Renaming the exercise file means
 		' changing this path too.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\a03-27.accdb" '複製後ファイル
@@ -527,7 +527,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Rank = "A"			'ランク
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
-		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = 165			'操作後処理問題番号
+		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.TerminateWindow			'操作後処理問題番号
 		' This is passed unchanged to after-step 165. Unlike the other AfterPara1 values in this
 		' set, it is neither a path nor an object name from the instruction.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = "wndclass_desked_gsk"

@@ -39,7 +39,7 @@ Module Question4
         ' Only tasks 1, 4, 5, 15, 20, 21 and 25 assign before-steps or after-steps. The other
         ' tasks leave these members untouched, so they keep whatever value that ShikenInfo slot
         ' already held.
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = 107              '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile              '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ' The file name after the backslash must match the name 「データコピー」 that the instruction
         ' tells the learner to use. If the instruction text changes, this path has to change with
         ' it. The folder argument 5 is the same one task 21 uses.
@@ -92,7 +92,7 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Rank = "A"                       'ランク
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).SyouTask = 1                  '当該小問のタスク数
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = 170             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForReport             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ' With command 170, AfterPara1 holds the report name 「売上一覧表」 taken from the instruction,
         ' not a file path. It must stay identical to the name the learner is told to save under.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = "売上一覧表" '必要なファイルパス
@@ -112,12 +112,12 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
         ' Command 107 is set both before and after this task. The before-step gets only the bare
         ' file name in BeforePara2. The after-step gets the full path under GetFolderPath(39).
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforeQuestion = 107             '操作実行前に使用する操作メソッドコマンド１（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopySourceFilesToMyPictDir             '操作実行前に使用する操作メソッドコマンド１（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara1 = "" '必要なファイルパス
         ' "Gift.bmp" must match the image 「Gift」 named in the instruction and the file name in
         ' AfterPara1 below.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara2 = "Gift.bmp"
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = 107             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ' Same file name as BeforePara2, joined to GetFolderPath(39) with a backslash. Keep the
         ' two in step.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(39) & "\Gift.bmp" '必要なファイルパス
@@ -263,7 +263,7 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
         ' As in task 4, command 170 is given a report name, here 「講座別申込一覧」 from this task's
         ' instruction, not a file path.
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = 170             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForReport             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = "講座別申込一覧" '必要なファイルパス
 
         intCnt = intCnt + 1
@@ -337,7 +337,7 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
         ' Command 168 is given the form name 「会員名簿入力」 from this task's instruction, not a file
         ' path. Rename both together.
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = 168             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForForm             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = "会員名簿入力" '必要なファイルパス
 
         intCnt = intCnt + 1
@@ -355,7 +355,7 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
         ' Command 101 is the only before-step in this set that takes two paths: the source under
         ' SourceDir in BeforePara1 and the destination in BeforePara2.
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforeQuestion = 101             '操作実行前に使用する操作メソッドコマンド１（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile             '操作実行前に使用する操作メソッドコマンド１（必要なものだけ設定する）
         ' No backslash is added between SourceDir and the file name, unlike the GetFolderPath
         ' values in this method. This path is only right when SourceDir already ends in a
         ' separator.
@@ -364,7 +364,7 @@ Module Question4
         ' GetFolderPath(5) plus "\バックアップ.accdb". Change them together, and keep the file name in
         ' step with the database 「バックアップ」 named in this task's instruction.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\バックアップ.accdb"
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = 107             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\バックアップ.accdb" '必要なファイルパス
 
         intCnt = intCnt + 1
@@ -424,7 +424,7 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
         ' Command 166 is given the report name 「ツアーリスト」 from this task's instruction, not a file
         ' path. Rename both together.
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = 166             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseGroupingPaneForReport             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = "ツアーリスト" '必要なファイルパス
 
         intCnt = intCnt + 1

@@ -177,7 +177,7 @@ Module basDefinition
         RestoreSaveAutoRecoveryInfo
         RestoreQuickAccessToolbarStyle
         DelPresentationPackage
-        RestoreLAbelErrorCheck
+        RestoreLabelErrorCheck
         TerminateWindow
         CloseGroupingPaneForReport
         CloseGroupingPaneForForm

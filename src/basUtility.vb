@@ -8,16 +8,6 @@ Module basUtility
         AccessSharedDocuments = 39 'ピクチャ
     End Enum
 
-    ''' <summary>The tasks' steps: each member is the MaeSyori or AtoSyori code of that step.</summary>
-    Public Enum EnumQuestion
-        LinkExcel = 101 'BeforePara1 を BeforePara2 に複写
-        CheckTable = 107 'AfterPara1 のファイルを削除
-        SetOption = 164
-        CodeWindow = 165 'AfterPara1 のクラス名のウィンドウを終了
-        ReportField = 166 'AfterPara1 のレポートのグループ化ウィンドウを閉じる
-        ReportLayout = 170 'AfterPara1 のレポートのプロパティシートを閉じる
-    End Enum
-
     ''' <summary>The folder without a trailing "\", as the callers add one.</summary>
     Public Function GetFolderPath(ByVal Folder As Integer) As String
         Return Environment.GetFolderPath(CType(Folder, Environment.SpecialFolder)).TrimEnd("\"c, "/"c)

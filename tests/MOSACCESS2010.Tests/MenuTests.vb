@@ -9,6 +9,6 @@ Public Class MenuTests
         Assert.Equal({0, 0, 960, 768}, {WorkRect.Left, WorkRect.Top, WorkRect.Right, WorkRect.Bottom})
         Assert.Equal("a01-01.accdb", ShikenInfo(0, 0).QuestionFile)
         Assert.Equal("a04-34.accdb", ShikenInfo(3, 33).QuestionFile)
-        Assert.Equal(CShort(EnumQuestion.LinkExcel), ShikenInfo(0, 1).QuestionInfo(0).BeforeQuestion)
+        Assert.Equal(CShort(BeforeQuestion.CopyFile), ShikenInfo(0, 1).QuestionInfo(0).BeforeQuestion)
     End Sub
 End Class
