@@ -194,24 +194,24 @@ ErrorHandler:
 		
 		AtoSyori()
 		
-		If FileExist(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName) Then
+		If FileExist(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName) Then
 			' Read-only is cleared first so Kill can remove the copy.
-			SetAttr(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName, vbNormal)
+			SetAttr(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName, vbNormal)
 			
-			Kill(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName)
+			Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
 			
 			WaitTime = 1
 			WaitSecond(WaitTime)
 		End If
 		
-		If FileExist(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName) Then
+		If FileExist(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName) Then
 			MyApp.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveAll)
 			
 			WaitTime = 1
 			WaitSecond(WaitTime)
 			
-			SetAttr(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName, vbNormal)
-			Kill(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName)
+			SetAttr(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName, vbNormal)
+			Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
 			
 			SetMyApplication()
 		End If
@@ -247,8 +247,8 @@ ErrorHandler:
     
         CloseAllDocuments()
                 
-        If FileExist(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName) Then
-            Kill(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName)
+        If FileExist(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName) Then
+            Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
         End If
         MyApp.AutomationSecurity = DefaultSecurityLevel
     
@@ -268,9 +268,9 @@ ErrorHandler:
 		Dim afile As String
 		
 		' Removes leftover files matching a0?-*.* from the practice documents folder.
-		If FileExist(GetFolderPath(FolderType.MosDefaultDocuments) & "\a0?-*.*") Then
-			SetAttr(GetFolderPath(FolderType.MosDefaultDocuments) & "\a0?-*.*", vbNormal)
-			Kill(GetFolderPath(FolderType.MosDefaultDocuments) & "\a0?-*.*")
+		If FileExist(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\a0?-*.*") Then
+			SetAttr(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\a0?-*.*", vbNormal)
+			Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\a0?-*.*")
 		End If
 		
 		ExtraFiles(0) = ""
@@ -278,7 +278,7 @@ ErrorHandler:
 		
 		For Each afile In ExtraFiles
 			Dim FullName As String
-			FullName = GetFolderPath(FolderType.MosDefaultDocuments) & "\" & afile
+			FullName = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & afile
 			If FileExist(FullName) Then
 				SetAttr(FullName, vbNormal)
 				WaitSecond(1)
@@ -326,24 +326,24 @@ ErrorHandler:
         '前問題の処理
         If PreviousFileName Is Nothing Then
             'None
-        ElseIf FileExist(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName) Then
-            SetAttr(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName, vbNormal)
+        ElseIf FileExist(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName) Then
+            SetAttr(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName, vbNormal)
 
-            Kill(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName)
+            Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
 
             WaitTime = 1
             WaitSecond(WaitTime)
 
             ' If the copy still exists, Access is quit and the file deleted again. The instance is
             ' replaced at the check further down.
-            If FileExist(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName) Then
+            If FileExist(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName) Then
                 MyApp.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveAll)
 
                 WaitTime = 1
                 WaitSecond(WaitTime)
 
-                SetAttr(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName, vbNormal)
-                Kill(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & PreviousFileName)
+                SetAttr(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName, vbNormal)
+                Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
 
                 WaitTime = 1
                 WaitSecond(WaitTime)
@@ -377,8 +377,8 @@ ErrorHandler:
             If FileExist(SourceDir & QuestionFileName) Then
                 ' The source file is left untouched. The candidate works on a copy in the practice
                 ' documents folder, made writable here.
-                FileCopy(SourceDir & QuestionFileName, GetFolderPath(FolderType.MosDefaultDocuments) & "\" & QuestionFileName)
-                SetAttr(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & QuestionFileName, vbNormal)
+                FileCopy(SourceDir & QuestionFileName, GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & QuestionFileName)
+                SetAttr(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & QuestionFileName, vbNormal)
             End If
         End If
 
@@ -391,7 +391,7 @@ ErrorHandler:
 
         ' The database is opened exclusively. A failed open is cleared, and the window is still
         ' arranged.
-        MyApp.OpenCurrentDatabase(GetFolderPath(FolderType.MosDefaultDocuments) & "\" & QuestionFileName, True, "")
+        MyApp.OpenCurrentDatabase(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & QuestionFileName, True, "")
         If Err.Number <> 0 Then
             Err.Clear()
         End If
@@ -472,7 +472,7 @@ ErrorHandler:
                     ' An empty BeforePara1 creates no folder, and the files go straight into the
                     ' base folder. BeforePara2 is always copied; Para3 to Para6 are copied only
                     ' when set, each keeping its file name.
-                    NewFolderName = GetFolderPath(FolderType.AccessSharedDocuments) & "\" & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
+                    NewFolderName = GetFolderPath(Environment.SpecialFolder.MyPictures) & "\" & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
                     If Not ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 = "" Then
                         MkDir(NewFolderName)
                     End If
@@ -491,7 +491,7 @@ ErrorHandler:
                     End If
                 Case BeforeQuestion.CopySourceFilesToMyDocDir 'フォルダを作成し、その中に、三つのファイル名を複写
                     ' This is the same as 107, but under the practice documents folder.
-                    NewFolder2Name = GetFolderPath(FolderType.MosDefaultDocuments) & "\" & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
+                    NewFolder2Name = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
                     If Not ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 = "" Then
                         MkDir(NewFolder2Name)
                     End If
@@ -577,7 +577,7 @@ ErrorHandler:
 			
 			locationspe = "   "
 			ValueName = "Path"
-			ValueData = GetFolderPath(FolderType.MosDefaultDocuments) & "\"
+			ValueData = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\"
 			
 			' A zero handle is treated as an absent slot. That slot is created here and the loop
 			' stops, so at most one key is added per call.

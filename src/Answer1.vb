@@ -1100,7 +1100,7 @@ CloseMe:
 
         Dim k As Integer
 
-        k = Get_File_Size(GetFolderPath(5) & "\" & QuestionFileName)
+        k = Get_File_Size(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & QuestionFileName)
 
         ' The size must lie strictly between 460000 and 650000.
         If (k >= 650000) Then

@@ -151,7 +151,7 @@ Module Answer3
         Dim fullPath As String
 
         FName = "ギフト.accdb"
-        fullPath = GetFolderPath(5) + "\" + FName
+        fullPath = GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\" + FName
         ConStr = MyApp.CurrentProject.Connection.ConnectionString
 
         ' Guards the IndexOf calls below against a connection string of Nothing.

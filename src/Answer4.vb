@@ -89,7 +89,7 @@ Module Answer4
         Const Q_FILE_SIZE As Integer = 647168
         Q1 = True
 
-        Dim sPath As String = GetFolderPath(5) & "\" & "データコピー.accdb"
+        Dim sPath As String = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "データコピー.accdb"
         If Not FileExist(sPath) Then
             Q1 = False
         End If

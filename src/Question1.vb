@@ -1,6 +1,6 @@
 ''' <summary>
 ''' This module holds the first practice set. SetQuestion1 writes only into ShikenInfo and reads
-''' SourceDir and GetFolderPath(5) to build the file paths.
+''' SourceDir and GetFolderPath(MyDocuments) to build the file paths.
 ''' </summary>
 Module Question1
 
@@ -65,21 +65,21 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
         ' Only a01-02 and a01-17 set BeforeQuestion here. BeforePara1 is built from SourceDir and
-        ' BeforePara2 from GetFolderPath(5), each with the same file name, so both must name the
+        ' BeforePara2 from GetFolderPath(MyDocuments), each with the same file name, so both must name the
         ' same file.
         ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile
         ' SourceDir is joined to the file name with no separator, so it must already end with a
-        ' path separator. GetFolderPath(5) below gets "\" added before the file name, so its
+        ' path separator. GetFolderPath(MyDocuments) below gets "\" added before the file name, so its
         ' result must not end with one, or the path gets a doubled separator.
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = SourceDir & "商品.xlsx"
-        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\商品.xlsx"
+        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\商品.xlsx"
         ' DelFile gets its file path through AfterPara1. Tasks without an AfterQuestion line
         ' leave that field unassigned by this method.
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
         ' AfterPara1 repeats the exact path built for BeforePara2, so the step after the task
         ' deletes the same file that the preparation step copied. If one of the two changes, the
         ' other must change with it.
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\商品.xlsx"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\商品.xlsx"
         j = j + 1
 
         ShikenInfo(i, j).QuestionFile = "a01-03.accdb"
@@ -299,14 +299,14 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
         ' This task uses the same CopyFile preparation and DelFile step as a01-02, but with a
         ' text file instead of a workbook. The paths follow the same SourceDir and
-        ' GetFolderPath(5) pattern, so the separator rules noted there apply here too.
+        ' GetFolderPath(MyDocuments) pattern, so the separator rules noted there apply here too.
         ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = SourceDir & "会員名簿追加分.txt"
-        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\会員名簿追加分.txt"
+        ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\会員名簿追加分.txt"
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
         ' As in a01-02, this is the same path as BeforePara2, so the preparation and the step
         ' refer to one file.
-        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\会員名簿追加分.txt"
+        ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\会員名簿追加分.txt"
         j = j + 1
 
         ShikenInfo(i, j).QuestionFile = "a01-18.accdb"

@@ -58,15 +58,15 @@ Module Question2
         ' SourceDir is joined to the file name with no separator. SourceDir must therefore already
         ' end with one, or the path runs the folder and file name together.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforePara1 = SourceDir & "教員.accdb"
-        ' A backslash is added after GetFolderPath(5), so its result must not already end with
+        ' A backslash is added after GetFolderPath(MyDocuments), so its result must not already end with
         ' one. The task text tells the student to import from the Documents folder, so this path
         ' and that text must name the same place.
-        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\教員.accdb"
+        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\教員.accdb"
         ' The after step gets exactly the path that the setup step wrote to, BeforePara2 above. If
         ' either path changes, the other must change with it, or the after step works on a file
         ' the setup never placed.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
-        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\教員.accdb"
+        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\教員.accdb"
 
         '実習問題2
         intTmpProblemCnt = intTmpProblemCnt + 1
@@ -386,9 +386,9 @@ Module Question2
         ' the task text with .accdb added. If the text's backup name changes, this name must
         ' change with it.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
-        ' As in task 1, a backslash is added after GetFolderPath(5), so its result must not
+        ' As in task 1, a backslash is added after GetFolderPath(MyDocuments), so its result must not
         ' already end with one.
-        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\顧客バックアップ.accdb"
+        ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\顧客バックアップ.accdb"
 
         '実習問題22
         intTmpProblemCnt = intTmpProblemCnt + 1

@@ -61,11 +61,11 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = SourceDir & "ギフト.accdb" '複製元ファイル
 		' This destination and AfterPara1 below are the same expression, so the after-step handles
 		' the very file the before-step placed. Change both together.
-		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\ギフト.accdb" '複製元ファイル
+		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ギフト.accdb" '複製元ファイル
 		' After-step 113 also appears in a03_12 and a03_27, each time with file paths in its
 		' parameters.
 		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseDelFile			'操作後処理問題番号
-		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\ギフト.accdb" '複製後ファイル
+		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ギフト.accdb" '複製後ファイル
 		'/////////////////////////////////////////////////////////
 
 		'/////a03_3/////////////////////////////////////////////
@@ -238,7 +238,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.MakeDirCopyFile			'操作前処理問題番号
 		' Keep the trailing backslash. BeforePara3 appends the file name straight onto this, while
 		' other paths in this file put "\" in front of the name.
-		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = GetFolderPath(26) & "\Microsoft\Templates\Access\" 'テンプレートフォルダ
+		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Templates\Access\" 'テンプレートフォルダ
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = SourceDir & "ツアー.accdt" '複製元ファイル
 		' BeforePara1 must already be set, because this path is built from it. With a folder X,
 		' BeforePara1 is X\Microsoft\Templates\Access\ and this becomes
@@ -248,9 +248,9 @@ Module Question3
 		' This reads BeforePara3, so it has to stay below that line. The after-step then gets the
 		' same template path the before-step copied to.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = ShikenInfo(P, C).QuestionInfo(0).BeforePara3 '複製後ファイル
-		' This names ツアー.accdb under GetFolderPath(5), the template's base name with .accdb in
+		' This names ツアー.accdb under GetFolderPath(MyDocuments), the template's base name with .accdb in
 		' place of .accdt.
-		ShikenInfo(P, C).QuestionInfo(0).AfterPara2 = GetFolderPath(5) & "\ツアー.accdb" '複製後ファイル
+		ShikenInfo(P, C).QuestionInfo(0).AfterPara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ツアー.accdb" '複製後ファイル
 		'/////////////////////////////////////////////////////////
 
 		'/////a03_13/////////////////////////////////////////////
@@ -335,9 +335,9 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = SourceDir & "顧客.csv" '複製元ファイル
 		' This is the same pairing as in a03_2: BeforePara2 and AfterPara1 name one path. Here the
 		' after-step is 107, where a03_2 uses 113.
-		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\顧客.csv" '複製元ファイル
+		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\顧客.csv" '複製元ファイル
 		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile			'操作後処理問題番号
-		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\顧客.csv" '複製後ファイル
+		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\顧客.csv" '複製後ファイル
 		'/////////////////////////////////////////////////////////
 
 		'/////a03_18/////////////////////////////////////////////
@@ -440,9 +440,9 @@ Module Question3
 		' the file name in AfterPara1 below.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = "Sea.JPG" '複製元ファイル
 		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile			'操作後処理問題番号
-		' This uses the same file name as BeforePara2, under GetFolderPath(39) rather than
-		' GetFolderPath(5).
-		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(39) & "\Sea.JPG" '複製後ファイル
+		' This uses the same file name as BeforePara2, under GetFolderPath(MyPictures) rather than
+		' GetFolderPath(MyDocuments).
+		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyPictures) & "\Sea.JPG" '複製後ファイル
 		'/////////////////////////////////////////////////////////
 
 		'/////a03_24/////////////////////////////////////////////
@@ -510,7 +510,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseDelFile			'操作後処理問題番号
 		' The file name repeats this task's QuestionFile. Renaming the exercise file means
 		' changing this path too.
-		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\a03-27.accdb" '複製後ファイル
+		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\a03-27.accdb" '複製後ファイル
 		'/////////////////////////////////////////////////////////
 
 		'/////a03_28/////////////////////////////////////////////

@@ -43,7 +43,7 @@ Module Question4
         ' The file name after the backslash must match the name 「データコピー」 that the instruction
         ' tells the learner to use. If the instruction text changes, this path has to change with
         ' it. The folder argument 5 is the same one task 21 uses.
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\データコピー.accdb" '必要なファイルパス
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\データコピー.accdb" '必要なファイルパス
 
         ' This increment must open every block after the first. Without it, the next block
         ' overwrites the previous task's entries. Inserting or removing a block shifts every later
@@ -111,16 +111,16 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).SyouTask = 1                  '当該小問のタスク数
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
         ' Command 107 is set both before and after this task. The before-step gets only the bare
-        ' file name in BeforePara2. The after-step gets the full path under GetFolderPath(39).
+        ' file name in BeforePara2. The after-step gets the full path under GetFolderPath(MyPictures).
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopySourceFilesToMyPictDir             '操作実行前に使用する操作メソッドコマンド１（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara1 = "" '必要なファイルパス
         ' "Gift.bmp" must match the image 「Gift」 named in the instruction and the file name in
         ' AfterPara1 below.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara2 = "Gift.bmp"
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
-        ' Same file name as BeforePara2, joined to GetFolderPath(39) with a backslash. Keep the
+        ' Same file name as BeforePara2, joined to GetFolderPath(MyPictures) with a backslash. Keep the
         ' two in step.
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(39) & "\Gift.bmp" '必要なファイルパス
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyPictures) & "\Gift.bmp" '必要なファイルパス
 
         intCnt = intCnt + 1
         ShikenInfo(intQuestionCnt, intCnt).QuestionFile = "a04-06.accdb" '問題06が使用するファイル
@@ -361,11 +361,11 @@ Module Question4
         ' separator.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara1 = SourceDir & "バックアップ.accdb" '必要なファイルパス
         ' BeforePara2 here and AfterPara1 two lines below hold the identical path,
-        ' GetFolderPath(5) plus "\バックアップ.accdb". Change them together, and keep the file name in
+        ' GetFolderPath(MyDocuments) plus "\バックアップ.accdb". Change them together, and keep the file name in
         ' step with the database 「バックアップ」 named in this task's instruction.
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara2 = GetFolderPath(5) & "\バックアップ.accdb"
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\バックアップ.accdb"
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
-        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(5) & "\バックアップ.accdb" '必要なファイルパス
+        ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\バックアップ.accdb" '必要なファイルパス
 
         intCnt = intCnt + 1
         ShikenInfo(intQuestionCnt, intCnt).QuestionFile = "a04-22.accdb" '問題22が使用するファイル

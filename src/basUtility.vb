@@ -2,15 +2,9 @@ Option Strict Off
 Option Explicit On
 
 Module basUtility
-    ''' <summary>GetFolderPath's folders: the same numbers as Environment.SpecialFolder.</summary>
-    Public Enum FolderType
-        MosDefaultDocuments = 5 'ドキュメント
-        AccessSharedDocuments = 39 'ピクチャ
-    End Enum
-
     ''' <summary>The folder without a trailing "\", as the callers add one.</summary>
-    Public Function GetFolderPath(ByVal Folder As Integer) As String
-        Return Environment.GetFolderPath(CType(Folder, Environment.SpecialFolder)).TrimEnd("\"c, "/"c)
+    Public Function GetFolderPath(ByVal Folder As Environment.SpecialFolder) As String
+        Return Environment.GetFolderPath(Folder).TrimEnd("\"c, "/"c)
     End Function
 
     ''' <summary>True when a file matching the path, wildcards allowed, exists.</summary>

@@ -16,7 +16,7 @@ Public Class AccessControlTests
         ResetAllOptions()
         Assert.Equal("Software\Microsoft\Office\14.0\Access\Security\Trusted Locations\Location0", FullLocation)
         Assert.Equal(0, RegOpenQueryValue(HKEY_CURRENT_USER, FullLocation, "Path", path))
-        Assert.Equal(GetFolderPath(FolderType.MosDefaultDocuments) & "\", path)
+        Assert.Equal(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\", path)
         Dim created As String = FullLocation
         RestoreAllOptions()
         Assert.Equal("", FullLocation)
@@ -27,12 +27,12 @@ Public Class AccessControlTests
     <Fact>
     Public Sub SetupCopiesIntoTheNamedFolder()
         Ship("Sea.JPG", <Picture/>)
-        IO.Directory.CreateDirectory(GetFolderPath(FolderType.AccessSharedDocuments))
+        IO.Directory.CreateDirectory(GetFolderPath(Environment.SpecialFolder.MyPictures))
         For Each Action As Short In {107, 108}
             ShikenInfo(2, 22).QuestionInfo(0).BeforeQuestion = Action
             ShikenInfo(2, 22).QuestionInfo(0).BeforePara1 = "海"
             Grade(2, 22, <Database/>)
-            Assert.True(IO.File.Exists(GetFolderPath(If(Action = 107, FolderType.AccessSharedDocuments, FolderType.MosDefaultDocuments)) & "/海/Sea.JPG"))
+            Assert.True(IO.File.Exists(GetFolderPath(If(Action = 107, Environment.SpecialFolder.MyPictures, Environment.SpecialFolder.MyDocuments)) & "/海/Sea.JPG"))
         Next
         ShikenInfo(2, 22).QuestionInfo(0).BeforeQuestion = 107
         ShikenInfo(2, 22).QuestionInfo(0).BeforePara1 = ""

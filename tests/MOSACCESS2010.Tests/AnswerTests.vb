@@ -129,7 +129,7 @@ Public Class AnswerTests
         Ship("ギフト.accdb", <Database Password=<%= Password %>/>)
         Return Grade(2, 1, <Database/>, Sub()
                                             MyApp.CloseCurrentDatabase()
-                                            MyApp.OpenCurrentDatabase(GetFolderPath(5) & "\ギフト.accdb", True, Password)
+                                            MyApp.OpenCurrentDatabase(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ギフト.accdb", True, Password)
                                         End Sub)
     End Function
 
