@@ -188,7 +188,6 @@ ErrorHandler:
 	Public Sub CloseQuestion()
         ' Resume Next lets a failed Kill fall through to the check below instead of stopping.
         On Error Resume Next
-		Dim WaitTime As Double
 		
 		ApplState = 1
 		
@@ -200,15 +199,13 @@ ErrorHandler:
 			
 			Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
 			
-			WaitTime = 1
-			WaitSecond(WaitTime)
+			WaitSecond(1)
 		End If
 		
 		If FileExist(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName) Then
 			MyApp.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveAll)
 			
-			WaitTime = 1
-			WaitSecond(WaitTime)
+			WaitSecond(1)
 			
 			SetAttr(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName, vbNormal)
 			Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
@@ -306,12 +303,8 @@ ErrorHandler:
 	''' </summary>
 	Public Sub ActivateQuestion()
         On Error Resume Next
-        Dim WaitTime As Double
 		Dim hWnd2 As Integer
 		
-		Dim SourceDir As String
-		
-		SourceDir = basVariable.SourceDir
         ' PreviousFileName is Nothing before the first question, so nothing is closed or deleted
         ' then.
         If PreviousFileName Is Nothing Then
@@ -319,8 +312,7 @@ ErrorHandler:
         Else
             ' The one-second wait comes before the file is deleted below.
             MyApp.CloseCurrentDatabase()
-            WaitTime = 1
-            WaitSecond(WaitTime)
+            WaitSecond(1)
         End If
 
         '前問題の処理
@@ -331,22 +323,19 @@ ErrorHandler:
 
             Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
 
-            WaitTime = 1
-            WaitSecond(WaitTime)
+            WaitSecond(1)
 
             ' If the copy still exists, Access is quit and the file deleted again. The instance is
             ' replaced at the check further down.
             If FileExist(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName) Then
                 MyApp.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveAll)
 
-                WaitTime = 1
-                WaitSecond(WaitTime)
+                WaitSecond(1)
 
                 SetAttr(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName, vbNormal)
                 Kill(GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & PreviousFileName)
 
-                WaitTime = 1
-                WaitSecond(WaitTime)
+                WaitSecond(1)
             End If
             Err.Clear()
         End If
@@ -434,7 +423,6 @@ ErrorHandler:
     
         Dim i As Short
         Dim BeforeFlag As Boolean
-        Dim WaitTime As Double
 
         Dim NewFolderName As String
         Dim NewFolder2Name As String
@@ -521,7 +509,7 @@ ErrorHandler:
                     MyApp.UserControl = False
                 Case BeforeQuestion.SetWarnings
                     ' A BeforePara1 of 0 turns Access warnings off; any other value turns them on.
-                    If CStr(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1) = 0 Then
+                    If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 = 0 Then
                         MyApp.DoCmd.SetWarnings(False)
                     Else
                         MyApp.DoCmd.SetWarnings(True)
@@ -656,7 +644,6 @@ ErrorHandler:
         On Error Resume Next
         Dim AfterFlag As Boolean
         Dim hWnd2, ws As Integer
-        Dim WaitTime As Double
         Dim MyBuf As New FixedLengthString(512 + 4)
     
         Dim ClassName As String
@@ -715,19 +702,16 @@ ErrorHandler:
                     ' Contents are deleted before RmDir, which only removes empty folders.
                     ' AfterPara2 to AfterPara6 count as set only when longer than 5 characters.
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1 & "\*.*")
-                    WaitTime = 1
-                    WaitSecond(WaitTime)
+                    WaitSecond(1)
                     RmDir(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2.Length > 5 Then
                         Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2 & "\*.*")
-                        WaitTime = 1
-                        WaitSecond(WaitTime)
+                        WaitSecond(1)
                         RmDir(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2)
                     End If
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara3.Length > 5 Then
                         Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara3 & "\*.*")
-                        WaitTime = 1
-                        WaitSecond(WaitTime)
+                        WaitSecond(1)
                         RmDir(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara3)
                     End If
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara4.Length > 5 Then
@@ -745,8 +729,7 @@ ErrorHandler:
                     CloseAllDocuments()
                     ' This waits two seconds after closing all documents, before the files are
                     ' deleted.
-                    WaitTime = 2
-                    WaitSecond(WaitTime)
+                    WaitSecond(2)
 
                     Kill(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara1)
                     If ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).AfterPara2.Length > 5 Then
@@ -862,9 +845,7 @@ ErrorHandler:
 	
 	Public Function CheckModalDialog() As Boolean
 		
-		Dim flag As Boolean = True
-		
-		Return flag
+		Return True
 		
 	End Function
 	
@@ -887,11 +868,9 @@ ErrorHandler:
 	
 	Public Sub CloseCurrentDb()
         On Error Resume Next
-		Dim WaitTime As Double
 		
 		MyApp.CurrentDb().Close()
-		WaitTime = 1
-		WaitSecond(WaitTime)
+		WaitSecond(1)
 	End Sub
 	
 	Public Sub ClosePropertyWindows()
@@ -904,7 +883,7 @@ ErrorHandler:
 	
 	''' <summary>
 	''' Opens the table in Design view if needed and hides the property and field panes. It then
-	''' closes the table with save option 1.
+	''' closes the table, saving it.
 	''' </summary>
 	Public Sub ClosePropertyWindowForTable(ByVal CurrentTable As String)
         On Error Resume Next
@@ -915,14 +894,13 @@ ErrorHandler:
         End If
         If MyApp.CurrentData.AllTables.Item(CurrentTable).IsLoaded = False Then
             MyApp.DoCmd.OpenTable(CurrentTable, Microsoft.Office.Interop.Access.AcView.acViewDesign, Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit)
-        ElseIf MyApp.CurrentData.AllTables.Item(CurrentTable).CurrentView <> 0 Then
-            ' A table open in another view is closed and reopened in Design view. Here -1 is the
-            ' default object type.
-            MyApp.DoCmd.Close(-1, CurrentTable, 0)
+        ElseIf MyApp.CurrentData.AllTables.Item(CurrentTable).CurrentView <> Microsoft.Office.Interop.Access.AcCurrentView.acCurViewDesign Then
+            ' A table open in another view is closed and reopened in Design view.
+            MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acDefault, CurrentTable, Microsoft.Office.Interop.Access.AcCloseSave.acSavePrompt)
             MyApp.DoCmd.OpenTable(CurrentTable, Microsoft.Office.Interop.Access.AcView.acViewDesign, Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit)
         End If
         ClosePropertyWindows()
-        MyApp.DoCmd.Close(-1, CurrentTable, 1)
+        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acDefault, CurrentTable, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
     End Sub
 	
 	Public Sub ClosePropertyWindowForReport(ByVal CurrentReport As String)
@@ -940,7 +918,7 @@ ErrorHandler:
             MyApp.DoCmd.OpenReport(CurrentReport, Microsoft.Office.Interop.Access.AcView.acViewLayout)
         End If
         ClosePropertyWindows()
-        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acReport, CurrentReport, 1)
+        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acReport, CurrentReport, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
     End Sub
 	
 	Public Sub ClosePropertyWindowForForm(ByVal CurrentForm As String)
@@ -949,15 +927,15 @@ ErrorHandler:
             Exit Sub
         End If
         If MyApp.CurrentProject.AllForms.Item(CurrentForm).IsLoaded = False Then
-            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, -1)
+            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings)
         ElseIf MyApp.Forms.Item(CurrentForm).Visible = False Then
-            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, -1)
+            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings)
 
         ElseIf MyApp.Forms.Item(CurrentForm).CurrentView <> Microsoft.Office.Interop.Access.AcFormView.acDesign Then
-            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, -1)
+            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings)
         End If
         ClosePropertyWindows()
-        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, CurrentForm, 1)
+        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, CurrentForm, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
     End Sub
 	
     Public Sub CloseGroupingPaneForForm(ByVal CurrentForm As String)
@@ -967,12 +945,12 @@ ErrorHandler:
             Exit Sub
         End If
         If MyApp.CurrentProject.AllForms.Item(CurrentForm).IsLoaded = False Then
-            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, -1)
+            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings)
         ElseIf MyApp.Forms.Item(CurrentForm).Visible = False Then
-            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, -1)
+            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings)
 
         ElseIf MyApp.Forms.Item(CurrentForm).CurrentView <> Microsoft.Office.Interop.Access.AcFormView.acDesign Then
-            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, -1)
+            MyApp.DoCmd.OpenForm(CurrentForm, Microsoft.Office.Interop.Access.AcFormView.acDesign,,, Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings)
         End If
         On Error Resume Next
         Dim cmbHwnd As Integer
@@ -987,7 +965,7 @@ ErrorHandler:
                 MyApp.CommandBars("Report Design").Controls(15).Execute()
             End If
         End If
-        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, CurrentForm, 1)
+        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, CurrentForm, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
     End Sub
 
 	
@@ -1016,7 +994,7 @@ ErrorHandler:
                 MyApp.CommandBars("Report Design").Controls(15).Execute()
             End If
         End If
-        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acReport, CurrentReport, 1)
+        MyApp.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acReport, CurrentReport, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
     End Sub
 	
 	Public Sub ForceQuitAppGraph()
