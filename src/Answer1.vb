@@ -106,21 +106,21 @@ Module Answer1
             Q1 = False
         End If
 
-        ' Indexes 0 and 1 are not checked. Types are the Access constants 100 label, 109 text box
-        ' and 127 empty cell. Every label must start at 1000 twips or more. Every text box must
-        ' start at or right of control 3's right edge, e.g. Left 1000 plus Width 1200 gives 2200.
+        ' Indexes 0 and 1 are not checked. Every label must start at 1000 twips or more. Every text
+        ' box must start at or right of control 3's right edge, e.g. Left 1000 plus Width 1200
+        ' gives 2200.
         For i = 2 To MyApp.Forms(FrmName).Controls.Count - 1
-            If MyApp.Forms(FrmName).Controls(i).ControlType = 100 Then
+            If MyApp.Forms(FrmName).Controls(i).ControlType = AcControlType.acLabel Then
                 ' ラベル
                 If MyApp.Forms(FrmName).Controls(i).Left < 1000 Then
                     Q1 = False
                 End If
-            ElseIf MyApp.Forms(FrmName).Controls(i).ControlType = 109 Then
+            ElseIf MyApp.Forms(FrmName).Controls(i).ControlType = AcControlType.acTextBox Then
                 ' テキストボックス
                 If MyApp.Forms(FrmName).Controls(i).Left < MyApp.Forms(FrmName).Controls(3).Left + MyApp.Forms(FrmName).Controls(3).Width Then
                     Q1 = False
                 End If
-            ElseIf MyApp.Forms(FrmName).Controls(i).ControlType = 127 Then
+            ElseIf MyApp.Forms(FrmName).Controls(i).ControlType = AcControlType.acEmptyCell Then
                 ' 空のセル
             End If
         Next
@@ -192,7 +192,7 @@ CloseMe:
         ' Labels are found by Caption and text boxes by Name. A control that is not found leaves
         ' its index at 0, so the comparisons below then use control 0.
         For i = 1 To MyApp.Forms(FormName).Controls.Count - 1
-            If MyApp.Forms(FormName).Controls(i).ControlType = 100 Then
+            If MyApp.Forms(FormName).Controls(i).ControlType = AcControlType.acLabel Then
                 If MyApp.Forms(FormName).Controls(i).Caption = "顧客ID" Then
                     ID_Label_Current_No = i
                 ElseIf MyApp.Forms(FormName).Controls(i).Caption = "顧客区分" Then
@@ -200,7 +200,7 @@ CloseMe:
                 End If
             End If
 
-            If MyApp.Forms(FormName).Controls(i).ControlType = 109 Then
+            If MyApp.Forms(FormName).Controls(i).ControlType = AcControlType.acTextBox Then
                 If MyApp.Forms(FormName).Controls(i).Name = "顧客ID" Then
                     ID_Text_Current_No = i
                 ElseIf MyApp.Forms(FormName).Controls(i).Name = "顧客区分" Then
@@ -267,7 +267,7 @@ CloseMe:
         End If
 
         For i = 1 To MyApp.Forms(FormName).Controls.Count - 1
-            If MyApp.Forms(FormName).Controls(i).ControlType = 100 Then
+            If MyApp.Forms(FormName).Controls(i).ControlType = AcControlType.acLabel Then
                 If MyApp.Forms(FormName).Controls(i).Caption = "都道府県" Then
                     P_Label_Current_No = i
                 ElseIf MyApp.Forms(FormName).Controls(i).Caption = "住所" Then
@@ -275,7 +275,7 @@ CloseMe:
                 End If
             End If
 
-            If MyApp.Forms(FormName).Controls(i).ControlType = 109 Then
+            If MyApp.Forms(FormName).Controls(i).ControlType = AcControlType.acTextBox Then
                 If MyApp.Forms(FormName).Controls(i).Name = "都道府県" Then
                     P_Text_Current_No = i
                 ElseIf MyApp.Forms(FormName).Controls(i).Name = "住所" Then
@@ -329,14 +329,14 @@ CloseMe:
         ' The page-number box is the text box whose ControlSource contains =[Page]. If several
         ' match, the last one wins.
         For i = 0 To MyApp.Reports(RepName).Controls.Count - 1
-            If MyApp.Reports(RepName).Controls(i).ControlType = 100 Then
+            If MyApp.Reports(RepName).Controls(i).ControlType = AcControlType.acLabel Then
                 ' ラベルの場合
                 If MyApp.Reports(RepName).Controls(i).Caption = "住所" Then
                     A_Label_Current_No = i
                 End If
             End If
 
-            If MyApp.Reports(RepName).Controls(i).ControlType = 109 Then
+            If MyApp.Reports(RepName).Controls(i).ControlType = AcControlType.acTextBox Then
                 ' テキストボックスの場合
                 If MyApp.Reports(RepName).Controls(i).ControlSource.IndexOf("=[Page]") >= 0 Then
                     A_Text_Current_No = i
@@ -446,11 +446,11 @@ CloseMe:
 
         QueName = "受注リスト"
 
-        ' The ElseIf chain stops at the first failing rule. Type 7 is the DAO double type, and 金額
-        ' must be the sixth field. Either operand order of the product is accepted.
+        ' The ElseIf chain stops at the first failing rule. 金額 must be a double and the sixth
+        ' field. Either operand order of the product is accepted.
         If MyApp.CurrentDb.QueryDefs(QueName).Fields.Count <> 6 Then
             Q1 = False
-        ElseIf MyApp.CurrentDb.QueryDefs(QueName).Fields("金額").Type <> 7 Then
+        ElseIf MyApp.CurrentDb.QueryDefs(QueName).Fields("金額").Type <> DAO.DataTypeEnum.dbDouble Then
             Q1 = False
         ElseIf MyApp.CurrentDb.QueryDefs(QueName).Fields("金額").OrdinalPosition <> 5 Then
             Q1 = False
@@ -565,13 +565,12 @@ CloseMe:
         TblName = "添乗員"
         i = MyApp.CurrentDb.TableDefs.Count - 1
 
-        ' Type 4 is the DAO long integer type and 10 the text type. The first index must be the
-        ' primary key.
+        ' The first index must be the primary key.
         If MyApp.CurrentDb.TableDefs(TblName).Fields.Count <> 2 Then Q1 = False : GoTo CloseMe
         If MyApp.CurrentDb.TableDefs(TblName).Fields(0).Name <> "コード" Then Q1 = False
-        If MyApp.CurrentDb.TableDefs(TblName).Fields(0).Type <> 4 Then Q1 = False
+        If MyApp.CurrentDb.TableDefs(TblName).Fields(0).Type <> DAO.DataTypeEnum.dbLong Then Q1 = False
         If MyApp.CurrentDb.TableDefs(TblName).Fields(1).Name <> "氏名" Then Q1 = False
-        If MyApp.CurrentDb.TableDefs(TblName).Fields(1).Type <> 10 Then Q1 = False
+        If MyApp.CurrentDb.TableDefs(TblName).Fields(1).Type <> DAO.DataTypeEnum.dbText Then Q1 = False
         If MyApp.CurrentDb.TableDefs(TblName).Indexes(0).Primary = False Then Q1 = False
         If MyApp.CurrentData.AllTables(TblName).IsLoaded Then Q1 = False
 
@@ -616,7 +615,7 @@ CloseMe:
         MyApp.Forms(FormName).Visible = False
 
         For i = 1 To MyApp.Forms(FormName).Controls.Count - 1
-            If MyApp.Forms(FormName).Controls(i).ControlType = 109 Then
+            If MyApp.Forms(FormName).Controls(i).ControlType = AcControlType.acTextBox Then
                 If MyApp.Forms(FormName).Controls(i).Name = "住所" Then
                     A_Text_Current_No = i
                 End If
@@ -711,8 +710,8 @@ CloseMe:
         MyApp.DoCmd.OpenForm(FormName, View:=AcFormView.acLayout)
         MyApp.Forms(FormName).Visible = False
 
-        ' The last control must be a subform, type 112.
-        If MyApp.Forms(FormName).Controls(MyApp.Forms(FormName).Controls.Count - 1).ControlType <> 112 Then
+        ' The last control must be a subform.
+        If MyApp.Forms(FormName).Controls(MyApp.Forms(FormName).Controls.Count - 1).ControlType <> AcControlType.acSubform Then
             Q1 = False
         End If
 
@@ -841,13 +840,13 @@ CloseMe:
 
         If MyApp.CurrentData.AllTables(TblName).IsLoaded Then Q1 = False : Exit Function
 
-        If MyApp.CurrentDb.TableDefs(TblName).Fields("人数").Type <> 4 Then Q1 = False
+        If MyApp.CurrentDb.TableDefs(TblName).Fields("人数").Type <> DAO.DataTypeEnum.dbLong Then Q1 = False
 
         ' The loop starts at 1, so the first field may be long integer. 人数 must be the only other
         ' one.
         For i = 1 To MyApp.CurrentDb.TableDefs(TblName).Fields.Count - 1
             If MyApp.CurrentDb.TableDefs(TblName).Fields(i).Name = "人数" Then Continue For
-            If MyApp.CurrentDb.TableDefs(TblName).Fields(i).Type = 4 Then Q1 = False
+            If MyApp.CurrentDb.TableDefs(TblName).Fields(i).Type = DAO.DataTypeEnum.dbLong Then Q1 = False
         Next
 
         CloseCurrentDb()
@@ -875,7 +874,7 @@ CloseMe:
 
         For i = 0 To MyApp.Reports(RepName).Controls.Count - 1
 
-            If MyApp.Reports(RepName).Controls(i).ControlType = 100 Then
+            If MyApp.Reports(RepName).Controls(i).ControlType = AcControlType.acLabel Then
                 If MyApp.Reports(RepName).Controls(i).Caption = "顧客名" Then
                     K_Label_Current_No = i
                 ElseIf MyApp.Reports(RepName).Controls(i).Caption = "顧客区分" Then
@@ -885,7 +884,7 @@ CloseMe:
                 End If
             End If
 
-            If MyApp.Reports(RepName).Controls(i).ControlType = 109 Then
+            If MyApp.Reports(RepName).Controls(i).ControlType = AcControlType.acTextBox Then
                 If MyApp.Reports(RepName).Controls(i).Name = "顧客名" Then
                     K_Text_Current_No = i
                 ElseIf MyApp.Reports(RepName).Controls(i).Name = "顧客区分" Then
@@ -1035,7 +1034,7 @@ CloseMe:
         End If
 
         For i = 0 To MyApp.Forms(FormName).Controls.Count - 1
-            If MyApp.Forms(FormName).Controls(i).ControlType = 104 Then
+            If MyApp.Forms(FormName).Controls(i).ControlType = AcControlType.acCommandButton Then
                 ' コマンドボタンの場合
                 Q1 = True
                 If MyApp.Forms(FormName).Controls(i).QuickStyle <> 37 Then Q1 = False

@@ -1006,7 +1006,7 @@ Module Answer2
 
                     ' Field types and attributes are compared as raw DAO numbers. Field 0 is 商品ID,
                     ' field 1 is 商品名 and field 2 is 単価, which the ordinal checks above require.
-                    If MyApp.CurrentDb.TableDefs(vTnm).Fields(0).Type <> 4 Then
+                    If MyApp.CurrentDb.TableDefs(vTnm).Fields(0).Type <> Microsoft.Office.Interop.Access.Dao.DataTypeEnum.dbLong Then
                         Q1 = False
                     End If
                     If MyApp.CurrentDb.TableDefs(vTnm).Fields(0).Attributes <> 17 Then
@@ -1016,7 +1016,7 @@ Module Answer2
                     If MyApp.CurrentDb.TableDefs(vTnm).Fields("商品名").OrdinalPosition <> 1 Then
                         Q1 = False
                     End If
-                    If MyApp.CurrentDb.TableDefs(vTnm).Fields(1).Type <> 10 Then
+                    If MyApp.CurrentDb.TableDefs(vTnm).Fields(1).Type <> Microsoft.Office.Interop.Access.Dao.DataTypeEnum.dbText Then
                         Q1 = False
                     End If
 
@@ -1024,7 +1024,7 @@ Module Answer2
                         Q1 = False
                     End If
 
-                    If MyApp.CurrentDb.TableDefs(vTnm).Fields(2).Type <> 4 Then
+                    If MyApp.CurrentDb.TableDefs(vTnm).Fields(2).Type <> Microsoft.Office.Interop.Access.Dao.DataTypeEnum.dbLong Then
                         Q1 = False
                     End If
 
@@ -1166,14 +1166,14 @@ Module Answer2
 
 
         '[備考]フィールドのデータ型はメモ型である
-        If MyApp.CurrentDb.TableDefs(vTableName).Fields("備考").Type <> 12 Then
+        If MyApp.CurrentDb.TableDefs(vTableName).Fields("備考").Type <> Microsoft.Office.Interop.Access.Dao.DataTypeEnum.dbMemo Then
             Q1 = False
         End If
 
         '[備考]フィールド以外のフィールドの[データ型]が、メモ型ではなくなっている
         For i = 0 To MyApp.CurrentDb.TableDefs(vTableName).Fields.Count - 1
             If MyApp.CurrentDb.TableDefs(vTableName).Fields(i).Name <> "備考" Then
-                If MyApp.CurrentDb.TableDefs(vTableName).Fields(i).Type = 12 Then
+                If MyApp.CurrentDb.TableDefs(vTableName).Fields(i).Type = Microsoft.Office.Interop.Access.Dao.DataTypeEnum.dbMemo Then
                     Q1 = False
                 End If
             End If
@@ -1194,7 +1194,7 @@ Module Answer2
             Q1 = False
         Else
             '照会が実行された場合の[商品コード]フィールドのデータシート上の列幅が標準幅(1inch)より広く表示されない
-            If MyApp.CurrentDb.QueryDefs(vqryName).Fields("商品コード").Type <> 10 Then
+            If MyApp.CurrentDb.QueryDefs(vqryName).Fields("商品コード").Type <> Microsoft.Office.Interop.Access.Dao.DataTypeEnum.dbText Then
                 Q1 = False
             End If
             '[商品コード]フィールドは左から一番目の列に表示されている。
@@ -1368,7 +1368,7 @@ Module Answer2
                 Q1 = False
             End If
 
-            If MyApp.CurrentDb.TableDefs(vTableName).Fields(vFieldName).Type <> 8 Then
+            If MyApp.CurrentDb.TableDefs(vTableName).Fields(vFieldName).Type <> Microsoft.Office.Interop.Access.Dao.DataTypeEnum.dbDate Then
                 Q1 = False
             End If
 

@@ -92,7 +92,7 @@ Module Answer3
         Dim TableName As String
         TableName = "教員名簿"
         'フィールドの確認
-        If CStr(MyApp.CurrentDb.TableDefs(TableName).Name) <> TableName Then
+        If MyApp.CurrentDb.TableDefs(TableName).Name <> TableName Then
             Q1 = False
         Else
             ' The field count is checked separately, so a third field fails even if the first two
@@ -101,7 +101,7 @@ Module Answer3
                 Q1 = False
             End If
 
-            If CStr(MyApp.CurrentDb.TableDefs(TableName).Fields(0).Name) <> "教員ID" Then
+            If MyApp.CurrentDb.TableDefs(TableName).Fields(0).Name <> "教員ID" Then
                 Q1 = False
             End If
 
@@ -109,7 +109,7 @@ Module Answer3
                 Q1 = False
             End If
 
-            If CStr(MyApp.CurrentDb.TableDefs(TableName).Fields(1).Name) <> "教員名" Then
+            If MyApp.CurrentDb.TableDefs(TableName).Fields(1).Name <> "教員名" Then
                 Q1 = False
             End If
 
@@ -940,9 +940,9 @@ L3:
                     ' Checks the first 10 rows. For example, 70 and 25 must give a total within
                     ' 0.5 of 95.
                     For row = 1 To 10
-                        val1 = CType(RS.Fields("筆記").Value, Integer)
-                        val2 = CType(RS.Fields("実技").Value, Integer)
-                        total = CType(RS.Fields("合計").Value, Integer)
+                        val1 = RS.Fields("筆記").Value
+                        val2 = RS.Fields("実技").Value
+                        total = RS.Fields("合計").Value
                         If Not ValueCheckWithError(total, val1 + val2, 0.5) Then
                             Q1 = False
                             Exit For
