@@ -651,14 +651,14 @@ L3:
     Private Function CheckQ317() As Boolean
         On Error Resume Next
         Q1 = True
-        Dim TNW As String
+        Dim TableName As String
         Dim CurrentDB As ADODB.Connection
         Dim SQL As String
         Dim Count As Integer
         Dim DumpData As String()
         Dim TestData(,) As String
 
-        TNW = "顧客"
+        TableName = "顧客"
         ' Row 0 holds the field names. Rows 1–4 hold the expected values for records 0, 1, 2 and
         ' 29.
         ReDim TestData(4, 8)
@@ -717,14 +717,14 @@ L3:
         If MyApp.CurrentData.AllTables.Count <> 18 Then
             Q1 = False
         Else
-            If MyApp.CurrentData.AllTables(TNW).Name <> TNW Then
+            If MyApp.CurrentData.AllTables(TableName).Name <> TableName Then
                 Q1 = False
             Else
                 ' Index 0 must be named after the key field and be primary.
-                If MyApp.CurrentDb.TableDefs(TNW).Indexes(0).Name <> "顧客ID" Then
+                If MyApp.CurrentDb.TableDefs(TableName).Indexes(0).Name <> "顧客ID" Then
                     Q1 = False
                 Else
-                    If Not MyApp.CurrentDb.TableDefs(TNW).Indexes(0).Primary Then
+                    If Not MyApp.CurrentDb.TableDefs(TableName).Indexes(0).Primary Then
                         Q1 = False
                     Else
                         Dim DB As Microsoft.Office.Interop.Access.Dao.Database
@@ -781,7 +781,7 @@ L3:
 
                         ' A linked table has a non-empty Connect string, so the table must be a
                         ' local copy.
-                        If MyApp.CurrentDb.TableDefs(TNW).Connect <> "" Then Q1 = False
+                        If MyApp.CurrentDb.TableDefs(TableName).Connect <> "" Then Q1 = False
                         If MyApp.CurrentProject.ImportExportSpecifications.Count <> 0 Then Q1 = False
 
                         RS.Close()
@@ -802,13 +802,13 @@ L3:
     Private Function CheckQ318() As Boolean
         On Error Resume Next
         Q1 = True
-        Dim TNW As String
-        TNW = "顧客"
+        Dim TableName As String
+        TableName = "顧客"
 
-        If MyApp.CurrentData.AllTables(TNW).IsLoaded Then
+        If MyApp.CurrentData.AllTables(TableName).IsLoaded Then
             Q1 = False
         Else
-            MyApp.DoCmd.OpenTable(TNW, , Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit)
+            MyApp.DoCmd.OpenTable(TableName, , Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit)
             If MyApp.Screen.ActiveDatasheet.FrozenColumns <> 3 Then Q1 = False
             MyApp.Screen.ActiveDatasheet.Visible = False
         End If
@@ -823,28 +823,28 @@ L3:
     Private Function CheckQ319() As Boolean
         On Error Resume Next
         Q1 = False
-        Dim FromName As String
+        Dim ReportName As String
         Dim i As Integer, OrderNo As Integer
-        FromName = "ギフト一覧"
+        ReportName = "ギフト一覧"
 
-        If MyApp.CurrentProject.AllReports(FromName).IsLoaded Then
+        If MyApp.CurrentProject.AllReports(ReportName).IsLoaded Then
             Q1 = False
         Else
-            MyApp.DoCmd.OpenReport(FromName, Microsoft.Office.Interop.Access.AcView.acViewDesign)
-            MyApp.Reports(FromName).Visible = False
+            MyApp.DoCmd.OpenReport(ReportName, Microsoft.Office.Interop.Access.AcView.acViewDesign)
+            MyApp.Reports(ReportName).Visible = False
 
-            For i = 0 To MyApp.Reports(FromName).Controls.Count - 1
-                If (MyApp.Reports(FromName).Controls(i).ControlType = Microsoft.Office.Interop.Access.AcControlType.acTextBox) Or (MyApp.Reports(FromName).Controls(i).ControlType = Microsoft.Office.Interop.Access.AcControlType.acCommandButton) Then
+            For i = 0 To MyApp.Reports(ReportName).Controls.Count - 1
+                If (MyApp.Reports(ReportName).Controls(i).ControlType = Microsoft.Office.Interop.Access.AcControlType.acTextBox) Or (MyApp.Reports(ReportName).Controls(i).ControlType = Microsoft.Office.Interop.Access.AcControlType.acCommandButton) Then
                     ' Every text box and command button must be a tab stop. The first one that is
                     ' not ends the loop.
-                    If MyApp.Reports(FromName).Controls(i).TabStop <> True Then
+                    If MyApp.Reports(ReportName).Controls(i).TabStop <> True Then
                         Q1 = False
                         Exit For
                     End If
                     ' Controls to the right of the reference control must have a higher TabIndex
                     ' than the control just before them in the collection.
-                    If MyApp.Reports(FromName).Controls(i).Left > MyApp.Reports(FromName).Controls("商品番号").Left Then
-                        If MyApp.Reports(FromName).Controls(i - 1).TabIndex >= MyApp.Reports(FromName).Controls(i).TabIndex Then
+                    If MyApp.Reports(ReportName).Controls(i).Left > MyApp.Reports(ReportName).Controls("商品番号").Left Then
+                        If MyApp.Reports(ReportName).Controls(i - 1).TabIndex >= MyApp.Reports(ReportName).Controls(i).TabIndex Then
                             Q1 = False
                             Exit For
                         End If
@@ -853,7 +853,7 @@ L3:
                 End If
             Next
             ' The count check can fail the result even after the loop passed.
-            If MyApp.Reports(FromName).Controls.Count <> 13 Then Q1 = False
+            If MyApp.Reports(ReportName).Controls.Count <> 13 Then Q1 = False
         End If
     End Function
 

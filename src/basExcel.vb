@@ -15,17 +15,17 @@ Module basExcel
         CheckAppExcel = False
 
         ' Matches any top-level Excel main window, not only the instance this module opened.
-        Dim microsoftExcel As Integer = FindWindow(ExcelClassName, vbNullString)
-        If microsoftExcel <> 0 Then
+        Dim hWnd As Integer = FindWindow(ExcelClassName, vbNullString)
+        If hWnd <> 0 Then
             CheckAppExcel = True
         End If
     End Function
     Public Sub ForceQuitAppExcel()
         On Error Resume Next
-        Dim microsoftExcel As Int32
+        Dim hWnd As Int32
 
-        microsoftExcel = FindWindow(ExcelClassName, vbNullString)
-        If microsoftExcel <> 0 Then
+        hWnd = FindWindow(ExcelClassName, vbNullString)
+        If hWnd <> 0 Then
             TerminateApplication(ExcelClassName, Nothing)
             System.Windows.Forms.Application.DoEvents()
         End If
@@ -53,36 +53,36 @@ Module basExcel
         MyAppExcel.Application.Visible = False
     End Sub
 
-    Public Function CheckExceKeepFormat(ByRef filename As String) As Boolean
+    Public Function CheckExcelKeepFormat(ByRef filename As String) As Boolean
         On Error Resume Next
 
-        CheckExceKeepFormat = False
+        CheckExcelKeepFormat = False
         ActivateWorkbook(filename)
         ' A workbook that did not open stays False.
-        CheckExceKeepFormat = MyAppExcel.Workbooks.Count > 0
+        CheckExcelKeepFormat = MyAppExcel.Workbooks.Count > 0
 
         ' Only the first worksheet is read. The result turns False when column A is checked
         ' against B, or else against C, with tolerance 0.1.
         If ValueCheckWithError(MyAppExcel.Worksheets.Item(1).Columns("A").ColumnWidth, MyAppExcel.Worksheets.Item(1).Columns("B").ColumnWidth, 0.1) = True Then
-            CheckExceKeepFormat = False
+            CheckExcelKeepFormat = False
         ElseIf ValueCheckWithError(MyAppExcel.Worksheets.Item(1).Columns("A").ColumnWidth, MyAppExcel.Worksheets.Item(1).Columns("C").ColumnWidth, 0.1) = True Then
-            CheckExceKeepFormat = False
+            CheckExcelKeepFormat = False
         End If
 
         CloseAllWorkbooks()
         QuitAppExcel()
     End Function
-    Public Function CheckExceKeepFormat(ByRef filename As String, ByRef ToColumn As Integer) As Boolean
+    Public Function CheckExcelKeepFormat(ByRef filename As String, ByRef ToColumn As Integer) As Boolean
         On Error Resume Next
 
-        CheckExceKeepFormat = False
+        CheckExcelKeepFormat = False
         ActivateWorkbook(filename)
 
         ' Starts False; any column from 2 to ToColumn that fails the check against A with
         ' tolerance 1 makes it True. ToColumn below 2 leaves it False.
         For i As Integer = 2 To ToColumn
             If ValueCheckWithError(MyAppExcel.Worksheets.Item(1).Columns("A").ColumnWidth, MyAppExcel.Worksheets.Item(1).Columns(i).ColumnWidth, 1) = False Then
-                CheckExceKeepFormat = True
+                CheckExcelKeepFormat = True
             End If
         Next
         CloseAllWorkbooks()

@@ -10,9 +10,9 @@ Friend Class frmFinish
         ' Image index follows HintMode: 0 and 1 map to themselves, any other value to 2.
         ' MouseEnter and MouseLeave use the same mapping, so both image lists need the same order.
         Select Case HintMode
-            Case 0
+            Case HintModeList.HONBAN
                 cmdScore.Image = ButtonImage.Images(0)
-            Case 1
+            Case HintModeList.HINT
                 cmdScore.Image = ButtonImage.Images(1)
             Case Else
                 cmdScore.Image = ButtonImage.Images(2)
@@ -36,19 +36,19 @@ Friend Class frmFinish
     Private Sub cmdScore_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdScore.Click
         On Error Resume Next
 
-        ' HintMode 0 computes and moves the score before opening the totals with HistoryIndex 1.
+        ' HONBAN computes and moves the score before opening the totals with HistoryIndex 1.
         ' Values outside 0 to 3 only hide this form.
         Select Case HintMode
-            Case 0
+            Case HintModeList.HONBAN
                 Call CalcScore()
                 Call MoveScoreInfo()
                 frmTotalScore.HistoryIndex = 1
                 frmTotalScore.Show()
-            Case 1
+            Case HintModeList.HINT
                 frmMenu.Visible = True
-            Case 2
+            Case HintModeList.RETRY
                 frmTotalScore.Show()
-            Case 3
+            Case HintModeList.SKILL
                 frmSkillAnswer.Show()
         End Select
         Me.Visible = False
@@ -65,9 +65,9 @@ Friend Class frmFinish
     Private Sub cmdScore_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdScore.MouseEnter
         On Error Resume Next
         Select Case HintMode
-            Case 0
+            Case HintModeList.HONBAN
                 cmdScore.Image = ButtonImageOver.Images(0)
-            Case 1
+            Case HintModeList.HINT
                 cmdScore.Image = ButtonImageOver.Images(1)
             Case Else
                 cmdScore.Image = ButtonImageOver.Images(2)
@@ -78,9 +78,9 @@ Friend Class frmFinish
     Private Sub cmdScore_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdScore.MouseLeave
         On Error Resume Next
         Select Case HintMode
-            Case 0
+            Case HintModeList.HONBAN
                 cmdScore.Image = ButtonImage.Images(0)
-            Case 1
+            Case HintModeList.HINT
                 cmdScore.Image = ButtonImage.Images(1)
             Case Else
                 cmdScore.Image = ButtonImage.Images(2)
@@ -88,14 +88,14 @@ Friend Class frmFinish
     End Sub
 
     ''' <summary>
-    ''' Bound to cmdCancel; index 3 is the cancel image in ButtonImageOver.
+    ''' Index 3 is the cancel image in ButtonImageOver.
     ''' </summary>
-    Private Sub cmdContinue_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.MouseEnter
+    Private Sub cmdCancel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.MouseEnter
         On Error Resume Next
         cmdCancel.Image = ButtonImageOver.Images(3)
     End Sub
 
-    Private Sub cmdContinue_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.MouseLeave
+    Private Sub cmdCancel_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.MouseLeave
         On Error Resume Next
         cmdCancel.Image = ButtonImage.Images(3)
     End Sub

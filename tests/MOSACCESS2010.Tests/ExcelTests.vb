@@ -26,16 +26,16 @@ Public Class ExcelTests
 
     <Fact>
     Public Sub KeepFormatComparesColumnAWithBAndC()
-        Assert.True(CheckExceKeepFormat(Workbook(20.7109375, 9.140625, 12.7109375)))
-        Assert.False(CheckExceKeepFormat(Workbook(9.140625, 9.140625, 20)))
-        Assert.False(CheckExceKeepFormat(Workbook(20, 9.140625, 20.05)))
+        Assert.True(CheckExcelKeepFormat(Workbook(20.7109375, 9.140625, 12.7109375)))
+        Assert.False(CheckExcelKeepFormat(Workbook(9.140625, 9.140625, 20)))
+        Assert.False(CheckExcelKeepFormat(Workbook(20, 9.140625, 20.05)))
         Assert.False(CheckAppExcel())
     End Sub
 
     <Fact>
     Public Sub KeepFormatFindsAColumnUpToToColumnThatDiffersFromA()
         Dim ToColumn As Integer = 3
-        Assert.True(CheckExceKeepFormat(Workbook(15, 15.5, 20), ToColumn))
-        Assert.False(CheckExceKeepFormat(Workbook(15, 15.5, 15.5, 30), ToColumn))
+        Assert.True(CheckExcelKeepFormat(Workbook(15, 15.5, 20), ToColumn))
+        Assert.False(CheckExcelKeepFormat(Workbook(15, 15.5, 15.5, 30), ToColumn))
     End Sub
 End Class
