@@ -446,8 +446,9 @@ ErrorHandler:
         For i = 0 To 3
             Select Case ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforeQuestion
                 Case BeforeQuestion.CopyFile
-                    ' For 101, 105, 106 and 110 the Para values are full source and target paths.
-                    ' For 107 and 108 they are bare file names under SourceDir.
+                    ' For CopyFile, Copy2File, Copy3File and MakeDirCopyFile the Para values are
+                    ' full source and target paths. For CopySourceFilesToMyPictDir and
+                    ' CopySourceFilesToMyDocDir they are bare file names under SourceDir.
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara2)
                 Case BeforeQuestion.Copy2File '二つのファイル名を複写
                     FileCopy(ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1, ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara2)
@@ -478,7 +479,8 @@ ErrorHandler:
                         FileCopy(SourceDir & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6, NewFolderName & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara6)
                     End If
                 Case BeforeQuestion.CopySourceFilesToMyDocDir 'フォルダを作成し、その中に、三つのファイル名を複写
-                    ' This is the same as 107, but under the practice documents folder.
+                    ' This is the same as CopySourceFilesToMyPictDir, but under the practice
+                    ' documents folder.
                     NewFolder2Name = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 & "\"
                     If Not ShikenInfo(BunruiNo, QuestionNo).QuestionInfo(i).BeforePara1 = "" Then
                         MkDir(NewFolder2Name)
@@ -634,10 +636,10 @@ ErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' Cleanup after a question. The codes here mean different actions than in MaeSyori. Codes 166
-    ''' to 170 close panes of the object named in AfterPara1 and run before CloseAllDocuments, while
-    ''' the database is still open. The rest run only when AfterFlag is set, after all documents are
-    ''' closed.
+    ''' Cleanup after a question, by the AfterQuestion steps. CloseGroupingPaneForReport to
+    ''' ClosePropertyWindowForReport close panes of the object named in AfterPara1 and run before
+    ''' CloseAllDocuments, while the database is still open. The rest run only when AfterFlag is
+    ''' set, after all documents are closed.
     ''' </summary>
     Public Sub AtoSyori()
 

@@ -65,12 +65,12 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
         ' Only a01-02 and a01-17 set BeforeQuestion here. BeforePara1 is built from SourceDir and
-        ' BeforePara2 from GetFolderPath(MyDocuments), each with the same file name, so both must name the
-        ' same file.
+        ' BeforePara2 from GetFolderPath(MyDocuments), each with the same file name, so both must
+        ' name the same file.
         ShikenInfo(i, j).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile
         ' SourceDir is joined to the file name with no separator, so it must already end with a
-        ' path separator. GetFolderPath(MyDocuments) below gets "\" added before the file name, so its
-        ' result must not end with one, or the path gets a doubled separator.
+        ' path separator. GetFolderPath(MyDocuments) below gets "\" added before the file name, so
+        ' its result must not end with one, or the path gets a doubled separator.
         ShikenInfo(i, j).QuestionInfo(0).BeforePara1 = SourceDir & "商品.xlsx"
         ShikenInfo(i, j).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\商品.xlsx"
         ' DelFile gets its file path through AfterPara1. Tasks without an AfterQuestion line
@@ -194,9 +194,9 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).Rank = "A"
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
-        ' ClosePropertyWindowForReport gets the report name as its only parameter. "ツアー" must stay identical
-        ' to the report named in the instruction text above and in a01-10.accdb, so renaming the
-        ' report in either place means changing this value too.
+        ' ClosePropertyWindowForReport gets the report name as its only parameter. "ツアー" must stay
+        ' identical to the report named in the instruction text above and in a01-10.accdb, so
+        ' renaming the report in either place means changing this value too.
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForReport
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = "ツアー"
         j = j + 1
@@ -363,9 +363,9 @@ Module Question1
         ShikenInfo(i, j).QuestionInfo(0).Rank = "A"
         ShikenInfo(i, j).QuestionInfo(0).SyouTask = 1
         ShikenInfo(i, j).QuestionInfo(0).Point1 = 1
-        ' CloseGroupingPaneForReport gets the report name "顧客連絡先", the same name the instruction text uses.
-        ' Renaming the report in the practice file or in the text means updating this parameter
-        ' too.
+        ' CloseGroupingPaneForReport gets the report name "顧客連絡先", the same name the instruction
+        ' text uses. Renaming the report in the practice file or in the text means updating this
+        ' parameter too.
         ShikenInfo(i, j).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseGroupingPaneForReport
         ShikenInfo(i, j).QuestionInfo(0).AfterPara1 = "顧客連絡先"
         j = j + 1

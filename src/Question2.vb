@@ -52,15 +52,15 @@ Module Question2
         ' to 34.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).Point1 = 1
         ' Only tasks 1, 13, 21 and 33 set any before or after step. Task 1 is the only one that
-        ' sets a step to run before the task. Step 101 gets two paths: the source file in
+        ' sets a step to run before the task. CopyFile gets two paths: the source file in
         ' BeforePara1 and the place it goes in BeforePara2.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile
         ' SourceDir is joined to the file name with no separator. SourceDir must therefore already
         ' end with one, or the path runs the folder and file name together.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforePara1 = SourceDir & "教員.accdb"
-        ' A backslash is added after GetFolderPath(MyDocuments), so its result must not already end with
-        ' one. The task text tells the student to import from the Documents folder, so this path
-        ' and that text must name the same place.
+        ' A backslash is added after GetFolderPath(MyDocuments), so its result must not already end
+        ' with one. The task text tells the student to import from the Documents folder, so this
+        ' path and that text must name the same place.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\教員.accdb"
         ' The after step gets exactly the path that the setup step wrote to, BeforePara2 above. If
         ' either path changes, the other must change with it, or the after step works on a file
@@ -253,10 +253,10 @@ Module Question2
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).Rank = "A"
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).SyouTask = 1
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).Point1 = 1
-        ' Step 166 gets a report name, not a path. The name must match the report named in the
-        ' task text character for character, including the full-width brackets being absent. The
-        ' task text tells the student to leave the report open, so the after step sees it still
-        ' open.
+        ' CloseGroupingPaneForReport gets a report name, not a path. The name must match the report
+        ' named in the task text character for character, including the full-width brackets being
+        ' absent. The task text tells the student to leave the report open, so the after step sees
+        ' it still open.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseGroupingPaneForReport
         ' This name is the same report the text refers to as 「予約状況」. Renaming the report in the
         ' exercise file means changing both this value and the text.
@@ -381,13 +381,12 @@ Module Question2
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).Rank = "A"
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).SyouTask = 1
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).Point1 = 1
-        ' Step 107 gets a file path here, as it did for task 1. This task has no setup step, so
-        ' only this path ties it to the Documents folder. The file name is the backup name from
-        ' the task text with .accdb added. If the text's backup name changes, this name must
-        ' change with it.
+        ' DelFile gets a file path here, as it did for task 1. This task has no setup step, so only
+        ' this path ties it to the Documents folder. The file name is the backup name from the task
+        ' text with .accdb added. If the text's backup name changes, this name must change with it.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile
-        ' As in task 1, a backslash is added after GetFolderPath(MyDocuments), so its result must not
-        ' already end with one.
+        ' As in task 1, a backslash is added after GetFolderPath(MyDocuments), so its result must
+        ' not already end with one.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\顧客バックアップ.accdb"
 
         '実習問題22
@@ -579,9 +578,9 @@ Module Question2
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).Rank = "A"
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).SyouTask = 1
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).Point1 = 1
-        ' Step 166 is used again with a report name. The name must match the report the task text
-        ' names exactly. Unlike task 13, the text here tells the student to save the report rather
-        ' than leave it open.
+        ' CloseGroupingPaneForReport is used again with a report name. The name must match the
+        ' report the task text names exactly. Unlike task 13, the text here tells the student to
+        ' save the report rather than leave it open.
         ShikenInfo(intTmpTestCnt, intTmpProblemCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseGroupingPaneForReport
         ' This is the same report the text refers to as 「個人成績一覧」. If either one is renamed, the
         ' other must be renamed too.

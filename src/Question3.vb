@@ -55,14 +55,14 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Rank = "A"			'ランク
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
-		' Before-step 101 takes a source path in BeforePara1 and a destination path in
-		' BeforePara2. a03_17 uses the same shape.
+		' CopyFile takes a source path in BeforePara1 and a destination path in BeforePara2. a03_17
+		' uses the same shape.
 		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile			'操作前処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = SourceDir & "ギフト.accdb" '複製元ファイル
 		' This destination and AfterPara1 below are the same expression, so the after-step handles
 		' the very file the before-step placed. Change both together.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ギフト.accdb" '複製元ファイル
-		' After-step 113 also appears in a03_12 and a03_27, each time with file paths in its
+		' CloseDelFile also appears in a03_12 and a03_27, each time with file paths in its
 		' parameters.
 		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseDelFile			'操作後処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ギフト.accdb" '複製後ファイル
@@ -233,8 +233,8 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Rank = "A"			'ランク
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
-		' Unlike the 101 blocks, this before-step takes three values, BeforePara1 to BeforePara3.
-		' Its after-step 113 takes two, AfterPara1 and AfterPara2.
+		' Unlike the CopyFile blocks, this before-step takes three values, BeforePara1 to
+		' BeforePara3. Its CloseDelFile takes two, AfterPara1 and AfterPara2.
 		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.MakeDirCopyFile			'操作前処理問題番号
 		' Keep the trailing backslash. BeforePara3 appends the file name straight onto this, while
 		' other paths in this file put "\" in front of the name.
@@ -248,8 +248,8 @@ Module Question3
 		' This reads BeforePara3, so it has to stay below that line. The after-step then gets the
 		' same template path the before-step copied to.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = ShikenInfo(P, C).QuestionInfo(0).BeforePara3 '複製後ファイル
-		' This names ツアー.accdb under GetFolderPath(MyDocuments), the template's base name with .accdb in
-		' place of .accdt.
+		' This names ツアー.accdb under GetFolderPath(MyDocuments), the template's base name with
+		' .accdb in place of .accdt.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\ツアー.accdb" '複製後ファイル
 		'/////////////////////////////////////////////////////////
 
@@ -334,7 +334,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile			'操作前処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = SourceDir & "顧客.csv" '複製元ファイル
 		' This is the same pairing as in a03_2: BeforePara2 and AfterPara1 name one path. Here the
-		' after-step is 107, where a03_2 uses 113.
+		' after-step is DelFile, where a03_2 uses CloseDelFile.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\顧客.csv" '複製元ファイル
 		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile			'操作後処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\顧客.csv" '複製後ファイル
@@ -436,7 +436,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
 		ShikenInfo(P, C).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopySourceFilesToMyPictDir			'操作前処理問題番号
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara1 = "" '複製元ファイル
-		' This is a bare file name, not joined to SourceDir as in the 101 blocks. It must match
+		' This is a bare file name, not joined to SourceDir as in the CopyFile blocks. It must match
 		' the file name in AfterPara1 below.
 		ShikenInfo(P, C).QuestionInfo(0).BeforePara2 = "Sea.JPG" '複製元ファイル
 		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile			'操作後処理問題番号
@@ -528,7 +528,7 @@ Module Question3
 		ShikenInfo(P, C).QuestionInfo(0).SyouTask = 1		'小タスク番号
 		ShikenInfo(P, C).QuestionInfo(0).Point1 = 1			'正答ステップ数
 		ShikenInfo(P, C).QuestionInfo(0).AfterQuestion = AfterQuestion.TerminateWindow			'操作後処理問題番号
-		' This is passed unchanged to after-step 165. Unlike the other AfterPara1 values in this
+		' This is passed unchanged to TerminateWindow. Unlike the other AfterPara1 values in this
 		' set, it is neither a path nor an object name from the instruction.
 		ShikenInfo(P, C).QuestionInfo(0).AfterPara1 = "wndclass_desked_gsk"
 		'/////////////////////////////////////////////////////////

@@ -93,8 +93,9 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).SyouTask = 1                  '当該小問のタスク数
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForReport             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
-        ' With command 170, AfterPara1 holds the report name 「売上一覧表」 taken from the instruction,
-        ' not a file path. It must stay identical to the name the learner is told to save under.
+        ' With ClosePropertyWindowForReport, AfterPara1 holds the report name 「売上一覧表」 taken from the
+        ' instruction, not a file path. It must stay identical to the name the learner is told to
+        ' save under.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = "売上一覧表" '必要なファイルパス
 
         intCnt = intCnt + 1
@@ -110,16 +111,17 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Rank = "A"                       'ランク
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).SyouTask = 1                  '当該小問のタスク数
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
-        ' Command 107 is set both before and after this task. The before-step gets only the bare
-        ' file name in BeforePara2. The after-step gets the full path under GetFolderPath(MyPictures).
+        ' CopySourceFilesToMyPictDir is set before this task and DelFile after it. The before-step
+        ' gets only the bare file name in BeforePara2. The after-step gets the full path under
+        ' GetFolderPath(MyPictures).
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopySourceFilesToMyPictDir             '操作実行前に使用する操作メソッドコマンド１（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara1 = "" '必要なファイルパス
         ' "Gift.bmp" must match the image 「Gift」 named in the instruction and the file name in
         ' AfterPara1 below.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara2 = "Gift.bmp"
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
-        ' Same file name as BeforePara2, joined to GetFolderPath(MyPictures) with a backslash. Keep the
-        ' two in step.
+        ' Same file name as BeforePara2, joined to GetFolderPath(MyPictures) with a backslash. Keep
+        ' the two in step.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyPictures) & "\Gift.bmp" '必要なファイルパス
 
         intCnt = intCnt + 1
@@ -261,8 +263,8 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Rank = "A"                       'ランク
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).SyouTask = 1                  '当該小問のタスク数
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
-        ' As in task 4, command 170 is given a report name, here 「講座別申込一覧」 from this task's
-        ' instruction, not a file path.
+        ' As in task 4, ClosePropertyWindowForReport is given a report name, here 「講座別申込一覧」 from
+        ' this task's instruction, not a file path.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForReport             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = "講座別申込一覧" '必要なファイルパス
 
@@ -335,8 +337,8 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Rank = "A"                       'ランク
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).SyouTask = 1                  '当該小問のタスク数
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
-        ' Command 168 is given the form name 「会員名簿入力」 from this task's instruction, not a file
-        ' path. Rename both together.
+        ' ClosePropertyWindowForForm is given the form name 「会員名簿入力」 from this task's instruction,
+        ' not a file path. Rename both together.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.ClosePropertyWindowForForm             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = "会員名簿入力" '必要なファイルパス
 
@@ -353,7 +355,7 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Rank = "A"                       'ランク
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).SyouTask = 1                  '当該小問のタスク数
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
-        ' Command 101 is the only before-step in this set that takes two paths: the source under
+        ' CopyFile is the only before-step in this set that takes two paths: the source under
         ' SourceDir in BeforePara1 and the destination in BeforePara2.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforeQuestion = BeforeQuestion.CopyFile             '操作実行前に使用する操作メソッドコマンド１（必要なものだけ設定する）
         ' No backslash is added between SourceDir and the file name, unlike the GetFolderPath
@@ -361,8 +363,8 @@ Module Question4
         ' separator.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara1 = SourceDir & "バックアップ.accdb" '必要なファイルパス
         ' BeforePara2 here and AfterPara1 two lines below hold the identical path,
-        ' GetFolderPath(MyDocuments) plus "\バックアップ.accdb". Change them together, and keep the file name in
-        ' step with the database 「バックアップ」 named in this task's instruction.
+        ' GetFolderPath(MyDocuments) plus "\バックアップ.accdb". Change them together, and keep the file
+        ' name in step with the database 「バックアップ」 named in this task's instruction.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).BeforePara2 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\バックアップ.accdb"
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.DelFile             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\バックアップ.accdb" '必要なファイルパス
@@ -422,8 +424,8 @@ Module Question4
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Rank = "A"                       'ランク
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).SyouTask = 1                  '当該小問のタスク数
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).Point1 = 1                    '配点
-        ' Command 166 is given the report name 「ツアーリスト」 from this task's instruction, not a file
-        ' path. Rename both together.
+        ' CloseGroupingPaneForReport is given the report name 「ツアーリスト」 from this task's instruction,
+        ' not a file path. Rename both together.
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterQuestion = AfterQuestion.CloseGroupingPaneForReport             '操作後に使用する操作メソッドコマンド1（必要なものだけ設定する）
         ShikenInfo(intQuestionCnt, intCnt).QuestionInfo(0).AfterPara1 = "ツアーリスト" '必要なファイルパス
 
