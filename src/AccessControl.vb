@@ -165,7 +165,7 @@ ErrorHandler:
 	
 	Public Sub AssignCource()
 		
-		OfficeCource = 65 'a
+		OfficeCource = OfficeCourceList.ACCESS2010MASTER 'a
 		' One entry per course, 0 to CourceNum - 1.
 		For i As Short = 0 To 3
 			CourceQuestionNum(i) = QuestionNum
@@ -1108,7 +1108,7 @@ ErrorHandler:
 		Dim udtMMI As MINMAXINFO
 		Dim lRet As Integer
 		
-		If uMsg = 36 Then
+		If uMsg = WM_GETMINMAXINFO Then
 			' MINMAXINFO is five POINTAPI pairs, 40 bytes. It is copied in from and back out to
 			' the buffer lParam points to.
 			CopyMemoryToMinMaxInfo(udtMMI, lParam, Len(udtMMI))

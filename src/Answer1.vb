@@ -587,15 +587,14 @@ CloseMe:
 
         Q1 = True
 
-        ' Relation attribute 0 enforces referential integrity with no cascade options. 2 is the
-        ' DAO flag for not enforced.
+        ' Relation attribute 0 enforces referential integrity with no cascade options.
         If MyApp.CurrentDb.Relations(RelationName3).Attributes <> 0 Then Q1 = False
         If MyApp.CurrentDb.Relations(RelationName3).Fields(0).Name <> "商品ID" Then Q1 = False
         ' The relationships window must be closed.
         If MyApp.CurrentObjectName.IndexOf("リレーションシップ") >= 0 Then Q1 = False
 
-        If MyApp.CurrentDb.Relations(RelationName4).Attributes <> 2 Then Q1 = False
-        If MyApp.CurrentDb.Relations(RelationName5).Attributes <> 2 Then Q1 = False
+        If MyApp.CurrentDb.Relations(RelationName4).Attributes <> DAO.RelationAttributeEnum.dbRelationDontEnforce Then Q1 = False
+        If MyApp.CurrentDb.Relations(RelationName5).Attributes <> DAO.RelationAttributeEnum.dbRelationDontEnforce Then Q1 = False
 
         CloseCurrentDb()
     End Function

@@ -198,32 +198,31 @@ Module Answer4
                 End If
             Next
 
-            ' 2 is acPRORLandscape.
-            If MyApp.Reports(sReportName).Printer.Orientation <> 2 Then
+            If MyApp.Reports(sReportName).Printer.Orientation <> Access.AcPrintOrientation.acPRORLandscape Then
                 Q1 = False
             End If
         End If
     End Function
     Private Function CheckQ405() As Boolean
         On Error Resume Next
-        Dim iReportsName As String
-        iReportsName = "ギフト一覧"
+        Dim sReportName As String
+        sReportName = "ギフト一覧"
         Q1 = True
 
-        If Not MyApp.CurrentProject.AllReports(iReportsName).IsLoaded Then
-            MyApp.DoCmd.OpenReport(iReportsName, Access.AcView.acViewLayout)
-            MyApp.Reports(iReportsName).Visible = False
+        If Not MyApp.CurrentProject.AllReports(sReportName).IsLoaded Then
+            MyApp.DoCmd.OpenReport(sReportName, Access.AcView.acViewLayout)
+            MyApp.Reports(sReportName).Visible = False
         End If
 
         Dim iIndex As Short = -1
         ' Section 1 is the report header. It must hold exactly two controls, one of which is the
         ' image.
-        If MyApp.Reports(iReportsName).Section(1).Controls.Count <> 2 Then
+        If MyApp.Reports(sReportName).Section(1).Controls.Count <> 2 Then
             Q1 = False
         Else
-            If MyApp.Reports(iReportsName).Section(1).Controls(0).ControlType = Access.AcControlType.acImage Then
+            If MyApp.Reports(sReportName).Section(1).Controls(0).ControlType = Access.AcControlType.acImage Then
                 iIndex = 0
-            ElseIf MyApp.Reports(iReportsName).Section(1).Controls(1).ControlType = Access.AcControlType.acImage Then
+            ElseIf MyApp.Reports(sReportName).Section(1).Controls(1).ControlType = Access.AcControlType.acImage Then
                 iIndex = 1
             Else
                 Q1 = False
@@ -231,9 +230,9 @@ Module Answer4
 
             If iIndex >= 0 Then
                 ' The picture path must contain "gift", ignoring case.
-                If MyApp.Reports(iReportsName).Section(1).Controls.Item(iIndex).Picture.ToLower.IndexOf("gift") < 0 Then
+                If MyApp.Reports(sReportName).Section(1).Controls.Item(iIndex).Picture.ToLower.IndexOf("gift") < 0 Then
                     Q1 = False
-                ElseIf MyApp.Reports(iReportsName).Section(1).Controls.Item(iIndex).Left >= 600 Then
+                ElseIf MyApp.Reports(sReportName).Section(1).Controls.Item(iIndex).Left >= 600 Then
                     Q1 = False
                 End If
             End If
@@ -470,9 +469,8 @@ Module Answer4
                         If Not (MyApp.CurrentDb().Relations.Item(1).Table = "顧客" And MyApp.CurrentDb().Relations.Item(1).ForeignTable = "ユーザー") Then
                             Q1 = False
                         Else
-                            ' 2 is dbRelationDontEnforce, so the relation must exist without
-                            ' referential integrity.
-                            If MyApp.CurrentDb().Relations.Item(1).Attributes <> 2 Then
+                            ' The relation must exist without referential integrity.
+                            If MyApp.CurrentDb().Relations.Item(1).Attributes <> Access.Dao.RelationAttributeEnum.dbRelationDontEnforce Then
                                 Q1 = False
                             End If
                         End If
@@ -515,14 +513,14 @@ Module Answer4
                 Q1 = False
             End If
             ' 0 means no flags are set, so 会員売上 must enforce referential integrity with no cascade
-            ' options. The other two relations must stay unenforced (2).
+            ' options. The other two relations must stay unenforced.
             If MyApp.CurrentDb().Relations.Item("会員売上").Attributes <> 0 Then
                 Q1 = False
             End If
-            If MyApp.CurrentDb().Relations.Item("取扱商品売上").Attributes <> 2 Then
+            If MyApp.CurrentDb().Relations.Item("取扱商品売上").Attributes <> Access.Dao.RelationAttributeEnum.dbRelationDontEnforce Then
                 Q1 = False
             End If
-            If MyApp.CurrentDb().Relations.Item("分類取扱商品").Attributes <> 2 Then
+            If MyApp.CurrentDb().Relations.Item("分類取扱商品").Attributes <> Access.Dao.RelationAttributeEnum.dbRelationDontEnforce Then
                 Q1 = False
             End If
         End If
@@ -1175,8 +1173,8 @@ Module Answer4
             Q1 = False
         End If
 
-        ' Here 会員売上 must be unenforced (2), which is the opposite of what CheckQ412 requires.
-        If MyApp.CurrentDb().Relations.Item("会員売上").Attributes <> 2 Then
+        ' Here 会員売上 must be unenforced, which is the opposite of what CheckQ412 requires.
+        If MyApp.CurrentDb().Relations.Item("会員売上").Attributes <> Access.Dao.RelationAttributeEnum.dbRelationDontEnforce Then
             Q1 = False
         End If
 
